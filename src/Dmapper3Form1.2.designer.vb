@@ -1,0 +1,51 @@
+Partial Class Dmapper3Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripLabelCONFIG As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ButtonEXIT As System.Windows.Forms.Button
+    Friend WithEvents ToolStripDropDownButtonHELP As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripLabelFILE As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ButtonOpenComPort As System.Windows.Forms.Button
+    Friend WithEvents PanelIncomingStatus As System.Windows.Forms.Panel
+    Friend WithEvents TextBoxCallsign As System.Windows.Forms.TextBox
+    Friend WithEvents LabelInComPort As System.Windows.Forms.Label
+    Friend WithEvents LabelProgramStatus As System.Windows.Forms.Label
+    Friend WithEvents TextBoxPGMmessage As System.Windows.Forms.TextBox
+    Friend WithEvents LabelPleaseRegisterNotice As System.Windows.Forms.Label
+    Friend WithEvents TelnetConnectToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ListBox_decoded_strings As System.Windows.Forms.ListBox
+    Friend WithEvents ButtonResumeAutoScroll As System.Windows.Forms.Button
+    Friend WithEvents LinkLabelWebPage As System.Windows.Forms.LinkLabel
+    Friend WithEvents LabelStringType As System.Windows.Forms.Label
+    Friend WithEvents TimerAutoImportWait As System.Windows.Forms.Timer
+    Friend WithEvents LabelMapImportCountdownbox As System.Windows.Forms.Label
+    Friend WithEvents TimerAutoImportCountdownbox As System.Windows.Forms.Timer
+    Friend WithEvents LabelRegisteredTo As System.Windows.Forms.Label
+    Friend WithEvents ButtonPostToMap As System.Windows.Forms.Button
+    Friend WithEvents BetaTestLogToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConnectToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DisconnectToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TextBox_ComString As System.Windows.Forms.TextBox
+    Friend WithEvents LabelHold As System.Windows.Forms.Label
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents LabelOverdueWarning As System.Windows.Forms.Label
+    Friend WithEvents LabelHeardNotMoving As System.Windows.Forms.Label
+    Friend WithEvents LabelGreyNewPosition As System.Windows.Forms.Label
+    Friend WithEvents LabelMoving As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDownOverdueMins As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ToolStripDropDownButtonVIEW As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents DataRowsOnlyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DefaultScreenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SerialPort_A As System.IO.Ports.SerialPort
+    Friend WithEvents DataFilesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewFileFolderToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FreshStartDeleteAllDataFilesToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteThemxftxfrxtFilesUsedByTerrainNavigatorToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteTheNGTOPOFilesUsesByNatGeoTopoToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteTheFilesUsedByOziExplorerToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FreshStartDeleteAllTheDataFilesAboveToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,222 @@
+Option Strict Off
+Option Explicit On
+Imports System.IO
+Imports System.Xml
+Imports System.ComponentModel
+Imports SpeechLib
+Imports System.Runtime.InteropServices
+Partial Public Class Dmapper3Form1
+    Inherits System.Windows.Forms.Form
+
+    Delegate Sub InvokeDelegate()
+
+    Private Sub DeleteTheFilesUsedByOziExplorerToolStripMenuItem_Click( _
+    ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Handles DeleteTheFilesUsedByOziExplorerToolStripMenuItem.Click
+        Try
+            ' AllDialogs asks the user to confirm; with UICancelOption.DoNothing a cancel does not
+            ' throw, so "Files Deleted" still shows.
+            My.Computer.FileSystem.DeleteFile(datafilepath + "\dmapperOziBackup.wpt", _
+               FileIO.UIOption.AllDialogs, FileIO.RecycleOption.SendToRecycleBin, _
+               FileIO.UICancelOption.DoNothing)
+            MsgBox("Files Deleted", MsgBoxStyle.Information)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Information)
+        End Try
+    End Sub
+
+    Private Sub DeleteTheFilesUsedByGarminToolStripMenuItem_Click( _
+       ByVal sender As System.Object, ByVal e As System.EventArgs) _
+       Handles DeleteTheFilesUsedByGarminToolStripMenuItem.Click
+        Try
+            ' If this file is missing the exception skips the second delete, so
+            ' garminbcWaypoints.txt stays.
+            My.Computer.FileSystem.DeleteFile(datafilepath + "\garminbc.gpx", _
+               FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+            My.Computer.FileSystem.DeleteFile(datafilepath + "\garminbcWaypoints.txt", _
+               FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+            MsgBox("Files Deleted", MsgBoxStyle.Information)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Information)
+        End Try
+    End Sub
+
+    Private Sub FreshStartDeleteAllTheDataFilesAboveToolStripMenuItem_Click( _
+     ByVal sender As Object, ByVal e As System.EventArgs) _
+     Handles FreshStartDeleteAllTheDataFilesAboveToolStripMenuItem.Click
+        ' Resume Next lets every remaining delete and the final message run even when some of the
+        ' files do not exist.
+        On Error Resume Next
+        Dim response = MsgBox( _
+           "Are you sure you want to delete all the data files and move them to the recycle bin?", _
+           MsgBoxStyle.OkCancel)
+        If response = MsgBoxResult.Ok Then
+            Dim file2 As String
+            Dim filenumber As String
+            For fcount = 1 To 99999
+                filenumber = Str(fcount)
+                If filenumber < 10 Then filenumber = "0" + LTrim(Str(fcount))
+                ' Dir returns the first match each pass; since that file is then deleted, the next
+                ' pass finds another, until none remain.
+                file2 = Dir(datafilepath + "\dmapper*.*xf")
+                If file2 = "" Then
+                    Exit For
+                Else
+                    Debug.Print("Deleting: " & datafilepath + "\" + file2)
+                    My.Computer.FileSystem.DeleteFile(datafilepath + "\" + file2)
+                End If
+            Next
+            My.Computer.FileSystem.DeleteFile(datafilepath + "\dmapperNGTOPO.txt", _
+               FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+            My.Computer.FileSystem.DeleteFile(datafilepath + "\dmapperNGTOPOnowCall.txt", _
+               FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+            My.Computer.FileSystem.DeleteFile(datafilepath + "\dmapperNGTOPOnowCall.tmp", _
+               FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+            My.Computer.FileSystem.DeleteFile(datafilepath + "\dmapperOziBackup.wpt", _
+                FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+            My.Computer.FileSystem.DeleteFile(datafilepath + "\garminbc.gpx", _
+                FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+            My.Computer.FileSystem.DeleteFile(datafilepath + "\garminbcWaypoints.txt", _
+              FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+            MsgBox("All Map Data Files Deleted", MsgBoxStyle.Information)
+        End If
+    End Sub
+
+    Private Sub DeleteTheDebugLogFileDmapperlogToolStripMenuItem_Click( _
+     ByVal sender As System.Object, ByVal e As System.EventArgs) _
+     Handles DeleteTheDebugLogFileDmapperlogToolStripMenuItem.Click
+        Try
+            My.Computer.FileSystem.DeleteFile(datafilepath + "\dmapperlog.txt", _
+               FileIO.UIOption.AllDialogs, FileIO.RecycleOption.SendToRecycleBin, _
+               FileIO.UICancelOption.DoNothing)
+            ' Only reached if dmapperlog.txt was deleted without error.
+            My.Computer.FileSystem.DeleteFile(datafilepath + "\dmapperkiss.txt", _
+               FileIO.UIOption.AllDialogs, FileIO.RecycleOption.SendToRecycleBin, _
+               FileIO.UICancelOption.DoNothing)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Information)
+        End Try
+    End Sub
+
+    Private Sub CodeNotes()
+        'rowlicense items
+        'Unit Default    Missing!
+        'Unit WSPR   Missing!
+    End Sub
+
+    ''' <summary>
+    ''' The cast below holds because this handles ColumnHeaderMouseClick, which passes
+    ''' DataGridViewCellMouseEventArgs.
+    ''' </summary>
+    Private Sub SortEvent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Handles DataGridView1.ColumnHeaderMouseClick
+        Application.DoEvents()
+        Dim clickedCol As Integer = CType(e, System.Windows.Forms.DataGridViewCellMouseEventArgs).ColumnIndex
+        ' Only a click on column index 2 re-sorts, and only while the CaptureAll setting is on.
+        If clickedCol = 2 Then
+            If My.Settings.CaptureAll Then
+                ' Put back the real letter (kept in Tag) before sorting, so the "ALL" text does
+                ' not decide where its row lands.
+                For row As Object = 0 To rowlicense - 1
+                    Dim cell As DataGridViewCell = DataGridView1.Rows(row).Cells("Letter")
+                    If cell.Value = "ALL" Then
+                        cell.Value = cell.Tag
+                    End If
+                    cell = Nothing
+                Next
+                DataGridView1.Sort(DataGridView1.Columns("Letter"), System.ComponentModel.ListSortDirection.Ascending)
+                ' After the ascending sort, whichever row ends up last is labelled "ALL", keeping
+                ' that label at the bottom.
+                DataGridView1.Rows(rowlicense - 1).Cells("letter").Value = "ALL"
+            End If
+            Application.DoEvents()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Prints each waypoint in garminbc.gpx to the debug output and returns reportinfo unchanged.
+    ''' </summary>
+    Public Function ReadXML(ByVal reportinfo As String) As String
+        Dim xmlmemory = My.Computer.FileSystem.ReadAllText(datafilepath + "\garminbc.gpx")
+        Using reader As XmlReader = XmlReader.Create(New StringReader(xmlmemory))
+            reader.ReadToFollowing("wpt")
+            Do Until reader.EOF
+                reader.MoveToAttribute("lon")
+                Debug.Print("Longitude: " & reader.Value)
+                reader.MoveToAttribute("lat")
+                Debug.Print("Latitude: " & reader.Value)
+                reader.MoveToElement()  'Moves the reader back to the node that owns the current attribute 
+                reader.ReadToDescendant("name")
+                ' Reading the content moves the reader past the name element, onto the waypoint's
+                ' next child.
+                Debug.Print("Wpt Name: " & reader.ReadElementContentAsString)
+                While (reader.ReadState <> ReadState.Error)
+                    reader.MoveToElement()
+                    Debug.Print(reader.Name)
+                    Select Case reader.Name
+                        Case "desc"
+                            Debug.Print("Description: " & reader.ReadElementContentAsString)
+                        Case "sym"
+                            Debug.Print("Symbol: " & reader.ReadElementContentAsString)
+                        ' The reader reaches the waypoint's own end tag after its last child.
+                        Case "wpt"
+                            Debug.Print("All specified child elements read.")
+                            Exit While
+                        Case Else
+                            Debug.Print("Unspecified: " & reader.ReadElementContentAsString)
+                    End Select
+                End While
+                ' With no further waypoint, the reader stops on the parent's end tag, whose name
+                ' is "gpx".
+                reader.ReadToNextSibling("wpt")
+                Debug.Print(reader.Name)
+                If reader.Name = "gpx" Then Exit Do
+            Loop
+        End Using
+        Return reportinfo
+    End Function
+End Class
+
+''' <summary>
+''' User-scoped values are stored per Windows user; the defaults apply until a value is saved.
+''' </summary>
+Friend NotInheritable Class FormSettings
+    Inherits Global.System.Configuration.ApplicationSettingsBase
+
+    <Global.System.Configuration.UserScopedSettingAttribute()> _
+    Public Property FormText() As String
+        Get
+            Return CType(Me("FormText"), String)
+        End Get
+        Set(ByVal value As String)
+            Me("FormText") = value
+        End Set
+    End Property
+    <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("0, 0")> _
+    Public Property FormLocation() As Point
+        Get
+            Return CType(Me("FormLocation"), Point)
+        End Get
+        Set(ByVal value As Point)
+            Me("FormLocation") = value
+        End Set
+    End Property
+    <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("225, 200")> _
+    Public Property FormSize() As Size
+        Get
+            Return CType(Me("FormSize"), Size)
+        End Get
+        Set(ByVal value As Size)
+            Me("FormSize") = value
+        End Set
+    End Property
+    <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("LightGray")> _
+    Public Property FormBackColor() As Color
+        Get
+            Return CType(Me("FormBackColor"), Color)
+        End Get
+        Set(ByVal value As Color)
+            Me("FormBackColor") = value
+        End Set
+    End Property
+End Class
