@@ -237,6 +237,10 @@ Partial Public Class Dmapper3Form1
         End Try
     End Sub
 
+    Sub telnetdemoexceedednotice()
+        MsgBox("The telnet time of this unregistered demo copy is used up." & vbCrLf & vbCrLf & "Register Dmapper (Config, Registration tab) to keep using telnet.", MsgBoxStyle.Exclamation + MsgBoxStyle.MsgBoxSetForeground, "Telnet Demo Limit")
+    End Sub
+
     Public Sub closetelnet()
         If LabelTelnetON.Visible = False Then Exit Sub
         If session.Connected Then ' End with the telnet session
@@ -491,6 +495,147 @@ startagain:
     End Sub
 #End Region
 
+#Region "Map posting"
+    ''' <summary>
+    ''' Brings up the map program and sends it the keystroke file's lines, so it imports its data
+    ''' file. MapPostingNow holds the receivers back while the keys go out.
+    ''' </summary>
+    Private Sub PostToMapNow(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPostToMap.Click, ToolStripLabelPostToMap.Click, LabelMapImportCountdownbox.Click
+        My.Settings.MapPostingNow = True
+        Try
+            AppActivate(mapprogram)
+            For Each keys As String In System.IO.File.ReadAllLines(KeystrokeFile)
+                SendKeys.SendWait(keys)
+                System.Threading.Thread.Sleep(SendkeySleepValue)
+            Next
+            TextBoxPGMmessage.Text = TimeOfDay & ": Posted to " & mapprogram
+        Catch ex As Exception
+            TextBoxPGMmessage.Text = TimeOfDay & ": Map program " & mapprogram & " is not running (" & ex.Message & ")"
+        Finally
+            My.Settings.MapPostingNow = False
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Counts the box down a second a tick and posts at 0, then starts again from 60.
+    ''' </summary>
+    Private Sub TimerAutoImportCountdownbox_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerAutoImportCountdownbox.Tick
+        LabelMapImportCountdownbox.Text = Val(LabelMapImportCountdownbox.Text) - 1
+        If Val(LabelMapImportCountdownbox.Text) <= 0 Then
+            PostToMapNow(sender, e)
+            LabelMapImportCountdownbox.Text = 60
+        End If
+    End Sub
+
+    Private Sub BtnInputCoords_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnInputCoords.Click, ToolStripLabelInputCoords.Click
+        FormInputCoord.Show()
+    End Sub
+#End Region
+
+#Region "Process incoming string"
+    ''' <summary>
+    ''' Decodes the string in comstring with the parser of its type, shows it, puts a position in
+    ''' its callsign row and writes the map files. ProcessingString holds the receivers back until
+    ''' it is done, error or not.
+    ''' </summary>
+    Public Sub PostComDataString()
+        Dim stringtype As String = comstring
+        Dim rawgpsdata As String = ""
+        Try
+            My.Settings.ProcessingString = True
+            If Trim(comstring) = "" Then Exit Try
+            dataLine = comstring
+            TextBox_ComString.Text = comstring
+            TextBoxCallsign.Text = Split(comstring, ">")(0)
+            LabelStringType.Text = detectstringtype(stringtype)
+            TextBoxPGMmessage.Text = TimeOfDay & ": Processing " & stringtype
+            Select Case stringtype
+                Case "Mic-E"
+                    decodedstring = parsestringtypeMICE(dataLine, stringtype, decodedstring, rawgpsdata)
+                Case "$GPGGA"
+                    rawgpsdata = Mid(dataLine, InStr(dataLine, "$GPGGA"))
+                    decodedstring = parsestringtypeGPGGA(dataLine, stringtype, decodedstring, rawgpsdata)
+                Case "$GPRMC"
+                    rawgpsdata = Mid(dataLine, InStr(dataLine, "$GPRMC"))
+                    decodedstring = parsestringtypeGPRMC(dataLine, stringtype, decodedstring, rawgpsdata)
+                Case "$GPWGT"
+                    decodedstring = parsestringtypeGPWGT(dataLine, stringtype, decodedstring, rawgpsdata)
+                Case "$GPWPL"
+                    decodedstring = parsestringtypeGPWPL(dataLine, stringtype, decodedstring, rawgpsdata)
+                Case "@position", "/position"
+                    rawgpsdata = Mid(dataLine, InStr(dataLine, ":" & Mid(stringtype, 1, 1)) + 1)
+                    decodedstring = parsestringtypeMOVING(dataLine, stringtype, decodedstring, rawgpsdata)
+                Case "!Digi/=Fixed"
+                    rawgpsdata = Mid(dataLine, If(InStr(dataLine, ":=") > 0, InStr(dataLine, ":="), InStr(dataLine, ":!")) + 1)
+                    decodedstring = parsestringtypeDIGIFIXED(dataLine, stringtype, decodedstring, rawgpsdata)
+                Case "APRS Message"
+                    If My.Settings.AllowMsgs = False Then
+                        TextBoxPGMmessage.Text = TimeOfDay & ": APRS Message not shown (Config: Allow APRS Messages is off)"
+                        Exit Try
+                    End If
+                    decodedstring = parsestringtypeAPRSmessage(dataLine, stringtype, decodedstring, rawgpsdata)
+                Case ">Status Packet"
+                    decodedstring = parsestringtypeSTATUSPACKET(dataLine, stringtype, decodedstring, rawgpsdata)
+                Case Else
+                    decodedstring = stringtype
+            End Select
+
+            ListBox_decoded_strings.Items.Add(decodedstring & "     " & comstring)
+            If My.Settings.ShowProcessingDetail Then ListBox_decoded_strings.Items.Add("     DETAIL: type " & stringtype & ", callsign " & TextBoxCallsign.Text & ", data " & rawgpsdata & ", received " & Now)
+            ' A selected line holds the list where it is until the resume button is clicked.
+            If ListBox_decoded_strings.SelectedIndices.Count = 0 Then
+                ListBox_decoded_strings.TopIndex = ListBox_decoded_strings.Items.Count - 1
+            Else
+                ButtonResumeAutoScroll.Visible = True
+            End If
+            If savelogfileconfig Then My.Computer.FileSystem.WriteAllText(datafilepath & "\dmapperlog.txt", Now & " " & comstring & vbCrLf & decodedstring & vbCrLf, True)
+
+            ' decodedstring is "latitude,longitude,time" for a position; anything else is only shown.
+            Dim position() As String = Split(decodedstring & ",", ",")
+            If Not (IsNumeric(position(0)) And IsNumeric(position(1))) Then Exit Try
+            latitude = position(0)
+            longitude = position(1)
+            Dim dupe As Boolean = False
+            If My.Settings.PreventDupes Then
+                For Each row As DataGridViewRow In DataGridView1.Rows
+                    If row.Cells("Callsign").Value = TextBoxCallsign.Text And row.Cells("Lat/Long (Decimal Degs)").Value = latitude & "/" & longitude Then dupe = True
+                Next
+            End If
+            callsignsreceived(New String() {TextBoxCallsign.Text, latitude, longitude}, posted, trackit, rowcolor)
+            If posted = False Then
+                TextBoxPGMmessage.Text = TimeOfDay & ": No free row for " & TextBoxCallsign.Text
+                Exit Try
+            End If
+            TextBoxPGMmessage.Text = TimeOfDay & ": " & TextBoxCallsign.Text & " in row " & postedLetter
+            If dupe Then
+                TextBoxPGMmessage.Text &= ", same position again: not posted to the map"
+            ElseIf My.Settings.SendToOFF = False Then
+                makestrings(latitude, longitude, TextBoxCallsign.Text, datafilepath, SendToMap, rowcolor)
+                If SendToOzi Then OziExplorer.oziCreateWaypoint(TextBoxCallsign.Text, Val(ozisymbol), latitude, longitude)
+                TextBoxPGMmessage.Text &= ", posted to the map files"
+            End If
+        Catch ex As Exception
+            Debug.Print("Error in Sub PostComDataString: " & ex.Message)
+            TextBoxPGMmessage.Text = TimeOfDay & ": Error processing string: " & ex.Message
+        Finally
+            My.Settings.ProcessingString = False
+        End Try
+    End Sub
+
+    Private Sub TextBox_ComString_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox_ComString.KeyPress
+        If e.KeyChar = ControlChars.Cr Then
+            comdatafifo.Enqueue(TextBox_ComString.Text)
+            e.Handled = True
+        End If
+    End Sub
+
+    Private Sub ButtonResumeAutoScroll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonResumeAutoScroll.Click
+        ListBox_decoded_strings.ClearSelected()
+        ListBox_decoded_strings.TopIndex = ListBox_decoded_strings.Items.Count - 1
+        ButtonResumeAutoScroll.Visible = False
+    End Sub
+#End Region
+
 #Region "Interpret Kiss Data from serial com port"
 
     ''' <summary>
@@ -525,7 +670,8 @@ startagain:
                 End If
                 If kissnumbers.Count > 0 Then kissarrayd(j) = kissnumbers.Dequeue
                 If kissnumbers.Count > 0 Then
-                    If kissnumbers.Peek = 192 Then kissarrayd(j) = kissnumbers.Dequeue
+                    ' The closing 192 goes in the next slot, after the frame's last byte.
+                    If kissnumbers.Peek = 192 And j > 0 Then j = j + 1 : kissarrayd(j) = kissnumbers.Dequeue
                 End If
                 If savelogfileconfig = True Then Print(filename, CStr(kissarrayd(j)) & ",")
 
@@ -569,10 +715,10 @@ kissframecomplete:
                     kissdigipeater = kissdigipeater & Chr(kissarrayd(pos) / 2)
                 End If
             Next
-            ' The message text starts right after the 240 byte.
+            ' The message text starts right after the 240 byte and ends before the closing 192 at j.
             pos = pos + 1
             Dim kissmessage As String = ""
-            Do While pos <> kissarrayd.Length() - 1
+            Do While pos < j
                 kissmessage = kissmessage & Chr(kissarrayd(pos))
                 pos = pos + 1
             Loop

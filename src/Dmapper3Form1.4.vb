@@ -32,9 +32,9 @@ Partial Public Class Dmapper3Form1
             ' If this file is missing the exception skips the second delete, so
             ' garminbcWaypoints.txt stays.
             My.Computer.FileSystem.DeleteFile(datafilepath + "\garminbc.gpx", _
-               FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+               FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin, FileIO.UICancelOption.ThrowException)
             My.Computer.FileSystem.DeleteFile(datafilepath + "\garminbcWaypoints.txt", _
-               FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+               FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin, FileIO.UICancelOption.ThrowException)
             MsgBox("Files Deleted", MsgBoxStyle.Information)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information)
@@ -67,17 +67,17 @@ Partial Public Class Dmapper3Form1
                 End If
             Next
             My.Computer.FileSystem.DeleteFile(datafilepath + "\dmapperNGTOPO.txt", _
-               FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+               FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin, FileIO.UICancelOption.ThrowException)
             My.Computer.FileSystem.DeleteFile(datafilepath + "\dmapperNGTOPOnowCall.txt", _
-               FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+               FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin, FileIO.UICancelOption.ThrowException)
             My.Computer.FileSystem.DeleteFile(datafilepath + "\dmapperNGTOPOnowCall.tmp", _
-               FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+               FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin, FileIO.UICancelOption.ThrowException)
             My.Computer.FileSystem.DeleteFile(datafilepath + "\dmapperOziBackup.wpt", _
-                FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin, FileIO.UICancelOption.ThrowException)
             My.Computer.FileSystem.DeleteFile(datafilepath + "\garminbc.gpx", _
-                FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin, FileIO.UICancelOption.ThrowException)
             My.Computer.FileSystem.DeleteFile(datafilepath + "\garminbcWaypoints.txt", _
-              FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+              FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin, FileIO.UICancelOption.ThrowException)
             MsgBox("All Map Data Files Deleted", MsgBoxStyle.Information)
         End If
     End Sub
@@ -95,6 +95,81 @@ Partial Public Class Dmapper3Form1
                FileIO.UICancelOption.DoNothing)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information)
+        End Try
+    End Sub
+
+    Private Sub DeleteThemxftxfrxtFilesUsedByTerrainNavigatorToolStripMenuItem_Click( _
+    ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Handles DeleteThemxftxfrxtFilesUsedByTerrainNavigatorToolStripMenuItem.Click
+        DeleteDataFiles("dmapper.txf", "dmapper.rxf", "dmapper.mxf", "dmapperhistory.mxf", "dmapperhistory.rxf")
+    End Sub
+
+    Private Sub DeleteTheNGTOPOFilesUsesByNatGeoTopoToolStripMenuItem_Click( _
+    ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Handles DeleteTheNGTOPOFilesUsesByNatGeoTopoToolStripMenuItem.Click
+        DeleteDataFiles("dmapperNGTOPO.txt", "dmapperNGTOPOnow.txt", "dmapperNGTOPOnowCall.txt", "dmapperNGTOPOnowCall.tmp")
+    End Sub
+
+    ''' <summary>
+    ''' Deletes those of the named files in the data folder that exist.
+    ''' </summary>
+    Private Sub DeleteDataFiles(ByVal ParamArray filenames() As String)
+        Try
+            For Each filename As String In filenames
+                If My.Computer.FileSystem.FileExists(datafilepath + "\" + filename) Then
+                    My.Computer.FileSystem.DeleteFile(datafilepath + "\" + filename, _
+                       FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin, FileIO.UICancelOption.ThrowException)
+                End If
+            Next
+            MsgBox("Files Deleted", MsgBoxStyle.Information)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Information)
+        End Try
+    End Sub
+
+    Private Sub ViewFileFolderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewFileFolderToolStripMenuItem.Click
+        Try
+            System.Diagnostics.Process.Start(datafilepath)
+        Catch ex As Exception
+            MsgBox("Cannot open the data file folder " & datafilepath & vbCrLf & ex.Message, MsgBoxStyle.Information)
+        End Try
+    End Sub
+
+    Private Sub DefaultScreenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultScreenToolStripMenuItem.Click
+        TopMost = False
+        DataGridView1.Dock = DockStyle.None
+        BackColor = Color.Teal
+        ClientSize = New Size(1172, 602)
+        LoadConfiguration()
+    End Sub
+
+    Private Sub DataRowsOnlyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataRowsOnlyToolStripMenuItem.Click
+        DataGridView1.Dock = DockStyle.Fill
+        DataGridView1.BringToFront()
+    End Sub
+
+    ''' <summary>
+    ''' The small stay-on-top window that FormSettings holds, for timed posting beside the map.
+    ''' </summary>
+    Private Sub MiniViewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MiniViewToolStripMenuItem.Click
+        Dim miniview As New FormSettings
+        TopMost = True
+        Size = miniview.FormSize
+        Location = miniview.FormLocation
+        BackColor = miniview.FormBackColor
+        Text = miniview.FormText
+    End Sub
+
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
+        MsgBox(My.Application.Info.Title & "   Version " & Application.ProductVersion & vbCrLf & My.Application.Info.Copyright, MsgBoxStyle.Information, "About Dmapper")
+    End Sub
+
+    Private Sub BetaTestLogToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BetaTestLogToolStripMenuItem.Click
+        Try
+            System.Diagnostics.Process.Start("http://www.mapping-updates.example")
+        Catch ex As Exception
+            Debug.Print("BetaTestLogToolStripMenuItem_Click:" & ex.ToString)
+            MsgBox("Error choosing web link. Confirm you are connected to the internet.", MsgBoxStyle.OkCancel)
         End Try
     End Sub
 
@@ -131,6 +206,78 @@ Partial Public Class Dmapper3Form1
             End If
             Application.DoEvents()
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Names the grid's columns as the code reads them, adds the rowlicense rows with their letters
+    ''' and row colours, and restores the values that saveActiveSettings stored.
+    ''' </summary>
+    Sub SetupCells()
+        Dim columnnames() As String = {"Callsign", "Last Heard", "Letter", "Lat/Long (Decimal Degs)", "Tracking ON", "Tactical Name", "Use Call"}
+        ' One colour a row, in the order of makestrings' colour numbers 1 to 8.
+        Dim rowcolors() As Color = {Color.Blue, Color.Red, Color.Green, Color.Purple, Color.Black, Color.MediumBlue, Color.Chocolate, Color.Fuchsia}
+        For col As Integer = 0 To columnnames.Length - 1
+            DataGridView1.Columns(col).Name = columnnames(col)
+        Next
+        rowlicense = rowcolors.Length
+        DataGridView1.AllowUserToAddRows = False
+        DataGridView1.Rows.Clear()
+        For row As Integer = 0 To rowlicense - 1
+            DataGridView1.Rows.Add()
+            DataGridView1.Rows(row).Cells("Letter").Value = Chr(Asc("A") + row)
+            DataGridView1.Rows(row).Cells("Callsign").Style.BackColor = rowcolors(row)
+            DataGridView1.Rows(row).Cells("Callsign").Style.ForeColor = Color.White
+        Next
+        restoreActiveSettings("Callsign", "ActiveCallsigns")
+        restoreActiveSettings("Tracking ON", "ActiveTrackingON")
+        restoreActiveSettings("Tactical Name", "ActiveTactical")
+        restoreActiveSettings("Use Call", "ActiveUseCall")
+        captureAllLabel()
+    End Sub
+
+    ''' <summary>
+    ''' Stores the column's values of all rows, in row order and ending in commas, in the setting.
+    ''' </summary>
+    Sub saveActiveSettings(ByVal columnName As String, ByVal settingName As String)
+        Dim values As String = ""
+        For Each row As DataGridViewRow In DataGridView1.Rows
+            values &= row.Cells(columnName).Value & ","
+        Next
+        My.Settings(settingName) = values
+    End Sub
+
+    Sub restoreActiveSettings(ByVal columnName As String, ByVal settingName As String)
+        Dim values() As String = Split(My.Settings(settingName), ",")
+        For row As Integer = 0 To Math.Min(values.Length, DataGridView1.Rows.Count) - 1
+            If values(row) <> "" Then DataGridView1.Rows(row).Cells(columnName).Value = values(row)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' With Capture All on, the last row's Letter reads "ALL" and its real letter waits in the
+    ''' cell's Tag; off, the letter comes back.
+    ''' </summary>
+    Sub captureAllLabel()
+        With DataGridView1.Rows(rowlicense - 1).Cells("Letter")
+            If My.Settings.CaptureAll And .Value <> "ALL" Then
+                .Tag = .Value
+                .Value = "ALL"
+            ElseIf My.Settings.CaptureAll = False And .Value = "ALL" Then
+                .Value = .Tag
+            End If
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Every 15 seconds, a row not heard for longer than the overdue minutes gets a yellow Last
+    ''' Heard cell.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        For Each row As DataGridViewRow In DataGridView1.Rows
+            If row.Cells("Last Heard").Value <> "" Then
+                If (Now - CDate(row.Cells("Last Heard").Value)).TotalMinutes > NumericUpDownOverdueMins.Value Then row.Cells("Last Heard").Style.BackColor = Color.Yellow
+            End If
+        Next
     End Sub
 
     ''' <summary>

@@ -136,7 +136,7 @@ Module ModuleMakeMapFiles
         End If
 
         Dim basecamptrackname = trackname
-        GarminBaseCampstring = "-1, " + timecaption + ", " + latitude + ", " + longitude + ", " + " " + ", " + "3" + ", " + "1" + ", " + "0" + ", " + "0" + ", " + pinnumberhex + ", " + basecamptrackname + " @ " + datelinetxf
+        GarminBaseCampstring = "-1, " + timecaption + ", " + latitude + ", " + longitude + ", " + " " + ", " + My.Settings.OziOptions + ", " + "1" + ", " + "0" + ", " + "0" + ", " + pinnumberhex + ", " + basecamptrackname + " @ " + datelinetxf
         NGTOPOstring = latitude + ", " + longitude + ",0,   -777," + ", ," + timecaption
 
         Dim NGTOPOname As String = garmintrackname
@@ -156,17 +156,41 @@ Module ModuleMakeMapFiles
         GarminBaseCampstringText = "<wpt lat=" + Chr(34) + latitude + Chr(34) + " lon=" + Chr(34) + longitude + Chr(34) + ">" + "<name>" + NGTOPOtrackname + ":</name>" + "<desc>" + rowname + "-" + rowcalltime + "</desc>" + "<sym>" + garminicon + "</sym>" + "</wpt>"
         Debug.Print("GARMIN: " + GarminBaseCampstringText) 'for debug it's a lot easier to read in single mode
 
-        Call savefiles(datafilepath, txfstring, mxfstring, rxfstring, NGTOPOstringText, NGTOPOCALLSIGNstringText, SendToMap, GarminBaseCampstringText)
+        Call savefiles(datafilepath, txfstring, mxfstring, rxfstring, NGTOPOstringText, NGTOPOCALLSIGNstringText, SendToMap, GarminBaseCampstringText, GarminBaseCampstring)
         ' The tactical name must be set on this Tag before each call with UseTactical on, because
         ' it is cleared after every call.
         FormConfiguration.CheckboxMapTacticalNames.Tag = "" 'Makes sure the tacticalnames are set off before next use
     End Sub
 
     ''' <summary>
+    ''' Sets, for the map program that SendToMap names, the program to bring up (Config's process
+    ''' name override wins), the keystroke file beside the exe that makes it import its data, and
+    ''' that data file as savefiles writes it.
+    ''' </summary>
+    Public Sub SetMapProgramImportSettings(ByRef mapprogram, ByVal SendToMap, ByRef KeystrokeFile, ByRef datafile)
+        Select Case SendToMap
+            Case "SendToTNstd", "SendToTNpro"
+                mapprogram = "Terrain Navigator"
+                datafile = "dmapper.mxf"
+            Case "SendToNGTopo"
+                mapprogram = "TOPO!"
+                datafile = "dmapperNGTOPOnow.txt"
+            Case "SendToGarminBaseCamp"
+                mapprogram = "BaseCamp"
+                datafile = "garminbc.gpx"
+            Case "SendToOzi"
+                mapprogram = "OziExplorer"
+                datafile = "dmapperOziBackup.wpt"
+        End Select
+        KeystrokeFile = My.Application.Info.DirectoryPath & "\" & SendToMap & "Keys.txt"
+        If My.Settings.MapPgmNameOverride <> "" Then mapprogram = My.Settings.MapPgmNameOverride
+    End Sub
+
+    ''' <summary>
     ''' Appends or rewrites the map files for the program chosen by SendToMap. Any exception is
     ''' caught, reported with step1 to show how far it got, and all open file numbers are closed.
     ''' </summary>
-    Public Sub savefiles(datafilepath, txfstring, mxfstring, rxfstring, NGTOPOstringText, NGTOPOCALLSIGNstringText, SendToMap, GarminBaseCampstringText)
+    Public Sub savefiles(datafilepath, txfstring, mxfstring, rxfstring, NGTOPOstringText, NGTOPOCALLSIGNstringText, SendToMap, GarminBaseCampstringText, OziWaypointString)
         Dim tempfile_mystreamwriter As System.IO.StreamWriter
 
         Dim mystreamreader As System.IO.StreamReader
@@ -334,7 +358,12 @@ SkipNGTOPOappend:
                     My.Computer.FileSystem.WriteAllText(datafilepath + "\garminbcWaypoints.txt", GarminBaseCampstringText + vbCrLf, True)
                     step1 = "FileWrittenGarmin"
                 Case "SendToOzi"
-
+                    ' The live waypoint goes to OziExplorer from PostComDataString; this keeps a
+                    ' waypoint file of them that OziExplorer can load again.
+                    If Not My.Computer.FileSystem.FileExists(datafilepath + "\dmapperOziBackup.wpt") Then
+                        My.Computer.FileSystem.WriteAllText(datafilepath + "\dmapperOziBackup.wpt", "OziExplorer Waypoint File Version 1.1" + vbCrLf + "WGS 84" + vbCrLf + "Reserved 2" + vbCrLf + "Reserved 3" + vbCrLf, False)
+                    End If
+                    My.Computer.FileSystem.WriteAllText(datafilepath + "\dmapperOziBackup.wpt", OziWaypointString + vbCrLf, True)
             End Select
         Catch ex As Exception
             Debug.Print("Error in sub savefiles " + ex.Message + step1)

@@ -9,8 +9,7 @@ Partial Public Class Dmapper3Form1
 
     Private Sub Dmapper3Form1_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         LabelHold.Visible = False
-    ' The timer is started on every activation, whether or not timed posting is on.
-    TimerAutoImportCountdownbox.Start() ' restart the counter when ALT-TAB back to Dmapper
+        If My.Settings.AutoImportON Then TimerAutoImportCountdownbox.Start() ' restart the counter when ALT-TAB back to Dmapper
     End Sub ' when ALT-TAB from Dmapper to other programs
 
     Private Sub Dmapper3Form1_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
@@ -88,12 +87,12 @@ Partial Public Class Dmapper3Form1
     End Sub
     ''''''' UPGRADE my settings if new version ''''''''''''''''''''''''''''''''''''''''
     Sub UpgradeMySettings()
-        ' MustUpgrade is saved as False once the previous settings have been copied, so this runs
-        ' only on the first start of a new version.
+        ' MustUpgrade is saved as False with the other settings on exit, after the previous
+        ' settings have been copied, so this runs only on the first start of a new version. A save
+        ' here, before the settings are read, would store every default as blank.
         If My.Settings.MustUpgrade Then
             My.Settings.Upgrade()
             My.Settings.MustUpgrade = False
-            My.Settings.Save()
         End If
     End Sub
 
