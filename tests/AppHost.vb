@@ -21,6 +21,7 @@ Public Class AppHost
     Public Shared ReadOnly Inputs As New Queue(Of String)
     Public Shared ReadOnly FormsSeen As New HashSet(Of String)
     Public Shared MainForm As Dmapper3Form1
+    Public Shared ReadOnly StartState As New Dictionary(Of String, Object)
     Public Shared ReadOnly DataFolder As String = Path.Combine(Path.GetTempPath(), "dmapper3-tests-" & Process.GetCurrentProcess().Id)
     Private Shared ReadOnly answered As New HashSet(Of Form)
     Private Shared marshaller As Control
@@ -54,8 +55,63 @@ Public Class AppHost
             WaitFor(Function() FindForm(Of Dmapper3Form1)() IsNot Nothing AndAlso marshaller IsNot Nothing, "the main window")
             MainForm = FindForm(Of Dmapper3Form1)()
             WaitFor(Function() Ui(Function() MainForm.DataGridView1.Rows.Count > 0 And Not MainForm.LabelTelnetON.Visible), "the end of the main window's Load")
+            ' What the start left on screen, before any test changes it.
+            Ui(Sub()
+                   Dim config = Dmapper3.My.MyProject.Forms.FormConfiguration
+                   StartState("Config open on") = If(config.Visible, config.TabControlConfiguration.SelectedTab.Text, "closed")
+                   StartState("Telnet URL") = config.TextBoxTelnetURL.Text
+                   StartState("Com port") = config.NumericUpDown_ComPortNumber.Value
+                   StartState("9600 baud") = config.RadioButton9600.Checked
+                   StartState("Map posting off") = config.RadioButtonTurnOffAllMapPosting.Checked
+                   StartState("Register notice") = MainForm.LabelPleaseRegisterNotice.Visible
+                   StartState("Registered to") = MainForm.LabelRegisteredTo.Text
+                   StartState("Main window") = MainForm.Visible
+               End Sub)
         End SyncLock
     End Sub
+
+    ''' <summary>Queues the strings as the serial port does; the program's timer processes them.</summary>
+    Public Shared Sub Receive(ByVal ParamArray lines() As String)
+        Ui(Sub() Array.ForEach(lines, AddressOf MainForm.comdatafifo.Enqueue))
+        WaitFor(Function() Ui(Function() MainForm.comdatafifo.Count = 0 And Not Dmapper3.My.MySettings.Default.ProcessingString), "the strings to be processed")
+    End Sub
+
+    ''' <summary>Opens Config from the toolbar, lets the test change it, and saves it.</summary>
+    Public Shared Sub Configure(ByVal change As Action(Of FormConfiguration))
+        Ui(Sub()
+               MainForm.ToolStripLabelCONFIG.PerformClick()
+               change(Dmapper3.My.MyProject.Forms.FormConfiguration)
+               Dmapper3.My.MyProject.Forms.FormConfiguration.Button_SaveConfigExit.PerformClick()
+           End Sub)
+    End Sub
+
+    ''' <summary>Empties the data folder and the grid, and saves Config with this map program.</summary>
+    Public Shared Sub FreshStart(ByVal mapprogram As Func(Of FormConfiguration, RadioButton))
+        For Each leftover In Directory.GetFiles(DataFolder)
+            File.Delete(leftover)
+        Next
+        Configure(Sub(config)
+                      config.Label_SelectedDatafilePath.Text = DataFolder
+                      mapprogram(config).Checked = True
+                  End Sub)
+        Ui(Sub()
+               For Each row As DataGridViewRow In MainForm.DataGridView1.Rows
+                   For Each cell As DataGridViewCell In row.Cells
+                       If cell.OwningColumn.Name <> "Letter" Then cell.Value = Nothing
+                   Next
+                   row.Cells("Last Heard").Style.BackColor = Color.Empty
+               Next
+           End Sub)
+    End Sub
+
+    Public Shared Function Row(ByVal callsign As String) As DataGridViewRow
+        Return Ui(Function() MainForm.DataGridView1.Rows.Cast(Of DataGridViewRow)().FirstOrDefault(Function(r) CStr(r.Cells("Callsign").Value) = callsign))
+    End Function
+
+    Public Shared Function DataFile(ByVal name As String) As String()
+        Dim filepath = Path.Combine(DataFolder, name)
+        Return If(File.Exists(filepath), File.ReadAllLines(filepath), New String() {})
+    End Function
 
     Public Shared Function FindForm(Of T As Form)() As T
         SyncLock answered

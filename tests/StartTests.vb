@@ -3,22 +3,21 @@ Public Class StartTests
     <Fact>
     Public Sub StartsUnregisteredWithSplashMainWindowDefaultsAndConfigOnRegistration()
         Assert.Contains("SplashScreen1", AppHost.FormsSeen)
-        Assert.Contains(AppHost.Messages, Function(m) m.Contains("INVALID or MISSING DMAPPER REGISTRATION"))
+        Assert.Contains(AppHost.Messages, Function(m) m.StartsWith("INVALID or MISSING DMAPPER REGISTRATION"))
+        Dim state = AppHost.StartState
+        Assert.True(state("Main window"))
+        Assert.Equal("Registration", state("Config open on"))
+        Assert.True(state("Register notice"))
+        Assert.Matches("^Unregistered \(This beta version expires in 109[45] days\.\)$", state("Registered to"))
+        Assert.Equal("oregon.aprs2.net", state("Telnet URL"))
+        Assert.Equal(0D, state("Com port"))
+        Assert.True(state("9600 baud"))
+        Assert.True(state("Map posting off"))
+        Assert.False(AppHost.Ui(Function() Dmapper3.My.MySettings.Default.RegValid))
         AppHost.Ui(Sub()
-                       Dim main = AppHost.MainForm
-                       Assert.True(main.Visible)
-                       Assert.False(Dmapper3.My.MySettings.Default.RegValid)
-                       Assert.True(main.LabelPleaseRegisterNotice.Visible)
-                       Assert.Matches("Unregistered \(This beta version expires in 109\d days\.\)", main.LabelRegisteredTo.Text)
-                       Assert.Equal(8, main.DataGridView1.Rows.Count)
-                       Assert.Equal("A", main.DataGridView1.Rows(0).Cells("Letter").Value)
-                       Dim config = Dmapper3.My.MyProject.Forms.FormConfiguration
-                       Assert.True(config.Visible)
-                       Assert.Same(config.TabPage3, config.TabControlConfiguration.SelectedTab)
-                       Assert.Equal("oregon.aprs2.net", config.TextBoxTelnetURL.Text)
-                       Assert.Equal(0D, config.NumericUpDown_ComPortNumber.Value)
-                       Assert.True(config.RadioButton9600.Checked)
-                       Assert.True(config.RadioButtonTurnOffAllMapPosting.Checked)
+                       Dim grid = AppHost.MainForm.DataGridView1
+                       Assert.Equal({"A", "B", "C", "D", "E", "F", "G", "H"}, grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("Letter").Value)))
+                       Assert.False(grid.AllowUserToAddRows)
                    End Sub)
     End Sub
 End Class
