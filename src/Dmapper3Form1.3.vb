@@ -273,6 +273,8 @@ Partial Public Class Dmapper3Form1
                 Dim msg As Byte() = enc.GetBytes("user " & My.Settings.TelnetLoginName & " pass " & My.Settings.TelnetLoginPassword & " vers " & My.Application.Info.Title & " Ver" & Application.ProductVersion & " " & My.Settings.TelnetAddedServerCommands & vbCrLf)
                 networkstream.Write(msg, 0, msg.Length) 'send packet
 
+                ' closetelnet closes the stream under this loop; reading on ends with the session.
+                On Error Resume Next
                 While session.Connected
                     ts = Now
                     time = ts.TimeOfDay.TotalSeconds.ToString
@@ -452,7 +454,7 @@ Partial Public Class Dmapper3Form1
             End If
 
             '### INTERPRET KISS DATA IF KISS MODE REQUESTED AND KISSNUMBERS HOLDS DATA.
-            If FormConfiguration.CheckBox_KISSmode.Checked = False And FormConfiguration.ChkbxTelnetKiss.Checked = False Then
+            If My.Settings.KissModeON = False And My.Settings.TelnetKissMode = False Then
                 GoTo startagain
             End If
             If kissnumbers.Count = 0 Then

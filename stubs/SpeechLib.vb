@@ -1,6 +1,6 @@
 ' STAND-IN for the Windows speech COM library (SpeechLib), a sound device that cannot be had here.
 ' SpVoice takes the rate and the text and speaks nothing.
-Namespace SpeechLib
+Namespace Global.SpeechLib
     Public Class SpVoice
         Public Property Rate As Integer
 

@@ -1,0 +1,89 @@
+<Collection("Dmapper3")>
+Public Class GridTests
+    <Fact>
+    Public Sub RowsAreSavedAndRestoredByTheNextStart()
+        AppHost.FreshStart(Function(c) c.RadioButtonTurnOffAllMapPosting)
+        AppHost.Ui(Sub()
+                       AppHost.MainForm.DataGridView1.Rows(2).Cells("Callsign").Value = "K7SAVE"
+                       AppHost.MainForm.DataGridView1.Rows(2).Cells("Tactical Name").Value = "Base camp"
+                       AppHost.MainForm.DataGridView1.Rows(2).Cells("Tracking ON").Value = "X"
+                       AppHost.MainForm.exitprogram()
+                   End Sub)
+        Dim restored = AppHost.Ui(Function()
+                                      Dim nextstart As New Dmapper3Form1
+                                      nextstart.Show()
+                                      Dim values = Enumerable.Range(0, 8).Select(Function(r) nextstart.DataGridView1.Rows(r).Cells("Callsign").Value & "|" & nextstart.DataGridView1.Rows(r).Cells("Tactical Name").Value & "|" & nextstart.DataGridView1.Rows(r).Cells("Tracking ON").Value).ToArray()
+                                      nextstart.Dispose()
+                                      Return values
+                                  End Function)
+        Assert.Equal("K7SAVE|Base camp|X", restored(2))
+        Assert.Equal("||", restored(0))
+    End Sub
+
+    <Fact>
+    Public Sub ANewCallsignTakesTheFirstFreeRowGreyThenRedWhenStillAndGreenWhenMoved()
+        AppHost.FreshStart(Function(c) c.RadioButtonTurnOffAllMapPosting)
+        AppHost.Ui(Sub() AppHost.MainForm.DataGridView1.Rows(0).Cells("Callsign").Value = "K7HELD")
+        Dim heard = Function() CType(AppHost.Ui(Function() AppHost.Row("K7MOVE").Cells("Last Heard").Style.BackColor), Color)
+        Dim lastHeardLongAgo = Sub() AppHost.Ui(Sub() AppHost.Row("K7MOVE").Cells("Last Heard").Value = CStr(Now.AddSeconds(-20)))
+        AppHost.Receive("K7MOVE>APRS:!4903.50N/07201.75W-")
+        Assert.Equal("B", AppHost.Row("K7MOVE").Cells("Letter").Value)
+        Assert.Equal(Color.Gray, heard())
+        AppHost.Receive("K7MOVE>APRS:!4903.50N/07201.75W-")
+        Assert.Equal(Color.Gray, heard())
+        lastHeardLongAgo()
+        AppHost.Receive("K7MOVE>APRS:!4903.50N/07201.75W-")
+        Assert.Equal(Color.Red, heard())
+        lastHeardLongAgo()
+        AppHost.Receive("K7MOVE>APRS:!4904.50N/07201.75W-")
+        Assert.Equal(Color.Green, heard())
+        Assert.Equal("49.0750/-72.0292", AppHost.Row("K7MOVE").Cells("Lat/Long (Decimal Degs)").Value)
+    End Sub
+
+    <Fact>
+    Public Sub CaptureAllPutsUnknownCallsignsInTheAllRowWhichStaysLastWhenSorted()
+        AppHost.FreshStart(Function(c) c.RadioButtonTurnOffAllMapPosting)
+        AppHost.Receive(Enumerable.Range(1, 8).Select(Function(n) "K7RW" & n & ">APRS:!4903.50N/07201.75W-").ToArray())
+        AppHost.Receive("K7LATE>APRS:!4903.50N/07201.75W-")
+        Assert.Null(AppHost.Row("K7LATE"))
+        Assert.Contains("No free row", AppHost.Ui(Function() AppHost.MainForm.TextBoxPGMmessage.Text))
+
+        AppHost.Configure(Sub(c) c.CheckBoxCaptureAll.Checked = True)
+        Try
+            Dim letters = Function() AppHost.Ui(Function() AppHost.MainForm.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("Letter").Value)).ToArray())
+            Assert.Equal("ALL", letters()(7))
+            AppHost.Receive("K7LATE>APRS:!4903.50N/07201.75W-")
+            Assert.Equal("ALL", AppHost.Row("K7LATE").Cells("Letter").Value)
+            Assert.Null(AppHost.Row("K7RW8"))
+
+            AppHost.Ui(Sub()
+                           Dim grid = AppHost.MainForm.DataGridView1
+                           grid.Sort(grid.Columns("Letter"), System.ComponentModel.ListSortDirection.Descending)
+                           Dim click As New DataGridViewCellMouseEventArgs(2, -1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                           grid.GetType().GetMethod("OnColumnHeaderMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {click})
+                       End Sub)
+            Assert.Equal({"A", "B", "C", "D", "E", "F", "G", "ALL"}, letters())
+            Assert.Equal("K7LATE", AppHost.Ui(Function() AppHost.MainForm.DataGridView1.Rows(7).Cells("Callsign").Value))
+        Finally
+            AppHost.Configure(Sub(c) c.CheckBoxCaptureAll.Checked = False)
+        End Try
+        Assert.Equal("H", AppHost.Ui(Function() AppHost.MainForm.DataGridView1.Rows(7).Cells("Letter").Value))
+    End Sub
+
+    <Fact>
+    Public Sub ARowNotHeardForLongerThanTheOverdueMinutesTurnsYellow()
+        AppHost.FreshStart(Function(c) c.RadioButtonTurnOffAllMapPosting)
+        AppHost.Receive("K7LATE>APRS:!4903.50N/07201.75W-", "K7NOW>APRS:!4903.50N/07201.75W-")
+        AppHost.Ui(Sub()
+                       AppHost.Row("K7LATE").Cells("Last Heard").Value = CStr(Now.AddMinutes(-11))
+                       AppHost.MainForm.NumericUpDownOverdueMins.Value = 10
+                       AppHost.MainForm.Timer1.Interval = 100
+                   End Sub)
+        Try
+            AppHost.WaitFor(Function() AppHost.Ui(Function() AppHost.Row("K7LATE").Cells("Last Heard").Style.BackColor = Color.Yellow), "the overdue colour")
+            Assert.Equal(Color.Gray, AppHost.Ui(Function() AppHost.Row("K7NOW").Cells("Last Heard").Style.BackColor))
+        Finally
+            AppHost.Ui(Sub() AppHost.MainForm.Timer1.Interval = 15000)
+        End Try
+    End Sub
+End Class

@@ -1,0 +1,154 @@
+Imports System.Net
+Imports System.Net.Sockets
+
+<Collection("Dmapper3")>
+Public Class InputTests
+    Private Shared ReadOnly KissFrame As Byte() = New Byte() {&HC0, 0, &H82, &HA0, &HA4, &HA6, &H40, &H40, &H60, &H96, &H6E, &H94, &H92, &HA6, &HA6, &H62, 3, &HF0}.Concat(Text.Encoding.ASCII.GetBytes("!4903.50N/07201.75W-kiss")).Concat({CByte(&HC0)}).ToArray()
+
+    <Fact>
+    Public Sub ManualCoordinatesAreQueuedAndTakeARow()
+        AppHost.FreshStart(Function(c) c.RadioButtonTurnOffAllMapPosting)
+        AppHost.Ui(Sub()
+                       AppHost.MainForm.BtnInputCoords.PerformClick()
+                       Dim coords = Dmapper3.My.MyProject.Forms.FormInputCoord
+                       Assert.True(coords.Visible)
+                       coords.txtCoordName.Text = "UNIT1"
+                       coords.btnCoordSave.PerformClick()
+                       Assert.False(coords.Visible)
+                   End Sub)
+        AppHost.Receive()
+        Assert.Equal("45.4525/-122.8558", AppHost.Row("UNIT1").Cells("Lat/Long (Decimal Degs)").Value)
+        Assert.Equal("UNIT1>:!4527.15N/12251.35W/Dmapper Manual Entry", AppHost.Ui(Function() AppHost.MainForm.TextBox_ComString.Text))
+    End Sub
+
+    <Theory>
+    <InlineData("TxtLatDegrees", "91", "Degrees cannot exceed 90. CONFIRM COORDINATE.")>
+    <InlineData("txtCoordName", "", "ENTER A <<NAME>> FOR THE MARKER")>
+    <InlineData("txtLatitudeNS", "X", "Only a single 'N' or 'S' allowed in the Latitude box")>
+    Public Sub ManualCoordinatesWithAFaultStayInTheDialog(ByVal box As String, ByVal typed As String, ByVal message As String)
+        Dim label As String = Nothing
+        Dim shown = AppHost.MessagesDuring(Sub()
+                                               AppHost.MainForm.BtnInputCoords.PerformClick()
+                                               Dim coords = Dmapper3.My.MyProject.Forms.FormInputCoord
+                                               coords.txtCoordName.Text = "UNIT2"
+                                               coords.Controls.Find(box, True).First().Text = typed
+                                               coords.btnCoordSave.PerformClick()
+                                               Assert.True(coords.Visible)
+                                               label = coords.LabelCoordInputMessage.Text
+                                               Assert.Empty(AppHost.MainForm.comdatafifo)
+                                               coords.Close()
+                                           End Sub)
+        Assert.Equal(message, If(shown = "", label, shown))
+    End Sub
+
+    <Fact>
+    Public Sub TelnetLogsInAndItsLinesReachTheGrid()
+        AppHost.FreshStart(Function(c) c.RadioButtonTurnOffAllMapPosting)
+        Dim server As New TcpListener(IPAddress.Loopback, 0)
+        server.Start()
+        Try
+            UseTelnetServer(server, False)
+            AppHost.Ui(Sub() AppHost.MainForm.ConnectToolStripMenuItem.PerformClick())
+            Using client = server.AcceptTcpClient(), stream = client.GetStream()
+                Dim login = New StreamReader(stream).ReadLine()
+                Assert.StartsWith("user None pass -1 vers Dmapper3 Ver3.0.0.0 filter a/50/-130/40/-115", login)
+                Dim feed = Text.Encoding.ASCII.GetBytes("K7TN1>APRS,TCPIP*:!4903.50N/07201.75W-" & vbCrLf & "K7TN2>APRS,TCPIP*:@092345z4530.00N/12230.00W>" & vbLf)
+                stream.Write(feed, 0, feed.Length)
+                AppHost.WaitFor(Function() AppHost.Row("K7TN2") IsNot Nothing, "the telnet lines in the grid")
+                Assert.Equal("49.0583/-72.0292", AppHost.Row("K7TN1").Cells("Lat/Long (Decimal Degs)").Value)
+                Assert.True(AppHost.Ui(Function() AppHost.MainForm.LabelTelnetON.Visible))
+                AppHost.Ui(Sub() AppHost.MainForm.DisconnectToolStripMenuItem.PerformClick())
+                Assert.False(AppHost.Ui(Function() AppHost.MainForm.LabelTelnetON.Visible))
+            End Using
+        Finally
+            server.Stop()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TelnetKissFramesAreDecodedToSourceDestinationAndText()
+        AppHost.FreshStart(Function(c) c.RadioButtonTurnOffAllMapPosting)
+        Dim server As New TcpListener(IPAddress.Loopback, 0)
+        server.Start()
+        Try
+            UseTelnetServer(server, True)
+            AppHost.Ui(Sub() AppHost.MainForm.ConnectToolStripMenuItem.PerformClick())
+            Using client = server.AcceptTcpClient(), stream = client.GetStream()
+                stream.Write(KissFrame, 0, KissFrame.Length)
+                AppHost.WaitFor(Function() AppHost.Row("K7JISS-1") IsNot Nothing, "the KISS frame in the grid")
+                Assert.Equal("K7JISS-1>APRS:!4903.50N/07201.75W-kiss", AppHost.Ui(Function() AppHost.MainForm.TextBox_ComString.Text))
+                AppHost.Ui(Sub() AppHost.MainForm.DisconnectToolStripMenuItem.PerformClick())
+            End Using
+        Finally
+            server.Stop()
+            AppHost.Configure(Sub(c) c.ChkbxTelnetKiss.Checked = False)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SerialTextLinesAndKissBytesAreRead()
+        AppHost.FreshStart(Function(c) c.RadioButtonTurnOffAllMapPosting)
+        AppHost.MainForm.SerialPort_A_DataReceived(New FakeSerialPort(Text.Encoding.ASCII.GetBytes("K7SER>APRS:!4903.50N/07201.75W-" & vbCr)), Nothing)
+        AppHost.Receive()
+        Assert.NotNull(AppHost.Row("K7SER"))
+
+        AppHost.Configure(Sub(c) c.CheckBox_KISSmode.Checked = True)
+        Try
+            AppHost.MainForm.SerialPort_A_DataReceived(New FakeSerialPort(KissFrame), Nothing)
+            AppHost.WaitFor(Function() AppHost.Row("K7JISS-1") IsNot Nothing, "the serial KISS frame in the grid")
+        Finally
+            AppHost.Configure(Sub(c) c.CheckBox_KISSmode.Checked = False)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SerialPortZeroIsDisabledAndAMissingPortIsReported()
+        AppHost.Configure(Sub(c) c.NumericUpDown_ComPortNumber.Value = 0)
+        AppHost.Ui(Sub() AppHost.MainForm.ButtonOpenComPort.PerformClick())
+        Assert.Equal("Com port set to 0 (Disabled)", AppHost.Ui(Function() AppHost.MainForm.TextBoxPGMmessage.Text))
+        AppHost.Configure(Sub(c) c.NumericUpDown_ComPortNumber.Value = 57)
+        Try
+            Assert.Equal("COM PORT [COM57] SPECIFIED CANNOT BE FOUND!", AppHost.MessagesDuring(Sub() AppHost.MainForm.OpenToolStripMenuItem.PerformClick()))
+            Assert.False(AppHost.Ui(Function() AppHost.MainForm.LabelComOpen.Visible))
+        Finally
+            AppHost.Configure(Sub(c) c.NumericUpDown_ComPortNumber.Value = 0)
+        End Try
+    End Sub
+
+    Private Shared Sub UseTelnetServer(ByVal server As TcpListener, ByVal kiss As Boolean)
+        AppHost.Configure(Sub(c)
+                              c.ComboBoxTelnetURL.Text = "127.0.0.1"
+                              c.ComboBoxTelnetPort.Text = CType(server.LocalEndpoint, IPEndPoint).Port.ToString()
+                              c.ChkbxTelnetKiss.Checked = kiss
+                          End Sub)
+    End Sub
+
+    ''' <summary>Stands for the serial port that SerialPort_A_DataReceived reads late-bound.</summary>
+    Public Class FakeSerialPort
+        Private ReadOnly data As Queue(Of Byte)
+        Public Property NewLine As String = vbLf
+        Public ReadOnly Property IsOpen As Boolean = True
+
+        Public Sub New(ByVal bytes As Byte())
+            data = New Queue(Of Byte)(bytes)
+        End Sub
+
+        Public ReadOnly Property BytesToRead As Integer
+            Get
+                Return data.Count
+            End Get
+        End Property
+
+        Public Function ReadByte() As Integer
+            Return data.Dequeue()
+        End Function
+
+        Public Function ReadLine() As String
+            Dim line As New Text.StringBuilder
+            Do While data.Count > 0 AndAlso Not line.ToString().EndsWith(NewLine)
+                line.Append(ChrW(data.Dequeue()))
+            Loop
+            Return line.ToString().Substring(0, line.Length - NewLine.Length)
+        End Function
+    End Class
+End Class
