@@ -48,7 +48,7 @@ Public Class FormConfiguration
         My.Settings.SendToTNpro = RadioButtonSendToTNproMap.Checked
         My.Settings.SendToGBC = RadioButtonSendToGarminBC.Checked
         My.Settings.SendToOFF = RadioButtonTurnOffAllMapPosting.Checked
-        ' ozisymbol is set only by ButtonOziOptions_Click.
+        ' ozisymbol holds the stored symbol until ButtonOziOptions_Click changes it.
         My.Settings.OziOptions = ozisymbol
         My.Settings.TracksWithLines = CheckBox_LeaveTracksWithLines.Checked
         My.Settings.TracksOnly = CheckBox_LeaveTracks.Checked
@@ -234,7 +234,7 @@ Public Class FormConfiguration
 
     End Sub
 
-    Dim ozisymbol
+    Dim ozisymbol = My.Settings.OziOptions
     ''' <summary>
     ''' Read once when the form instance is created, not on each click.
     ''' </summary>

@@ -347,8 +347,8 @@ SkipNGTOPOappend:
                     End If
 
                     filecontentsGarminNOW = "" 'initialize the var
-                    If My.Computer.FileSystem.FileExists(datafilepath & "\" & "GarminbcWaypoints.txt") Then
-                        filecontentsGarminNOW = My.Computer.FileSystem.ReadAllText(datafilepath & "\" & "GarminbcWaypoints.txt")
+                    If My.Computer.FileSystem.FileExists(datafilepath & "\" & "garminbcWaypoints.txt") Then
+                        filecontentsGarminNOW = My.Computer.FileSystem.ReadAllText(datafilepath & "\" & "garminbcWaypoints.txt")
                     End If
                     step1 = "FileWriteGarmin"
                     ' The gpx file is rebuilt whole each time from the stored waypoints read
