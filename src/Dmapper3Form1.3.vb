@@ -273,9 +273,10 @@ Partial Public Class Dmapper3Form1
                 Dim msg As Byte() = enc.GetBytes("user " & My.Settings.TelnetLoginName & " pass " & My.Settings.TelnetLoginPassword & " vers " & My.Application.Info.Title & " Ver" & Application.ProductVersion & " " & My.Settings.TelnetAddedServerCommands & vbCrLf)
                 networkstream.Write(msg, 0, msg.Length) 'send packet
 
-                ' closetelnet closes the stream under this loop; reading on ends with the session.
+                ' closetelnet closes the stream under this loop: the loop ends there, and an error from
+                ' the closed stream on the way out is passed over.
                 On Error Resume Next
-                While session.Connected
+                While session.Connected And networkstream.CanRead
                     ts = Now
                     time = ts.TimeOfDay.TotalSeconds.ToString
                     ' Both values are seconds since midnight held as strings and coerced to

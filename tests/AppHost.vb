@@ -104,6 +104,11 @@ Public Class AppHost
            End Sub)
     End Sub
 
+    ''' <summary>Waits until the callsign has a row and its string is fully processed.</summary>
+    Public Shared Sub WaitForRow(ByVal callsign As String)
+        WaitFor(Function() Row(callsign) IsNot Nothing AndAlso Not Ui(Function() Dmapper3.My.MySettings.Default.ProcessingString), callsign & " in the grid")
+    End Sub
+
     Public Shared Function Row(ByVal callsign As String) As DataGridViewRow
         Return Ui(Function() MainForm.DataGridView1.Rows.Cast(Of DataGridViewRow)().FirstOrDefault(Function(r) CStr(r.Cells("Callsign").Value) = callsign))
     End Function
@@ -172,6 +177,10 @@ Public Class AppHost
                             If Answers.Count > 0 Then answer = Answers.Dequeue()
                         End SyncLock
                         box.BeginInvoke(Sub() box.DialogResult = answer)
+                    ElseIf box.GetType().Name = "DialogForm" Then
+                        ' A common dialog (colour, folder) keeps the choice it opened with.
+                        answered.Add(box)
+                        box.BeginInvoke(Sub() box.DialogResult = DialogResult.OK)
                     ElseIf box.GetType() Is GetType(Form) AndAlso box.Controls.OfType(Of TextBox)().Any() Then
                         answered.Add(box)
                         Dim typed As String = Nothing

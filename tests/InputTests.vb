@@ -54,15 +54,15 @@ Public Class InputTests
                 Assert.StartsWith("user None pass -1 vers Dmapper3 Ver3.0.0.0 filter a/50/-130/40/-115", login)
                 Dim feed = Text.Encoding.ASCII.GetBytes("K7TN1>APRS,TCPIP*:!4903.50N/07201.75W-" & vbCrLf & "K7TN2>APRS,TCPIP*:@092345z4530.00N/12230.00W>" & vbLf)
                 stream.Write(feed, 0, feed.Length)
-                AppHost.WaitFor(Function() AppHost.Row("K7TN2") IsNot Nothing, "the telnet lines in the grid")
+                AppHost.WaitForRow("K7TN2")
                 Assert.Equal("49.0583/-72.0292", AppHost.Row("K7TN1").Cells("Lat/Long (Decimal Degs)").Value)
                 Assert.True(AppHost.Ui(Function() AppHost.MainForm.LabelTelnetON.Visible))
-                AppHost.Ui(Sub() AppHost.MainForm.DisconnectToolStripMenuItem.PerformClick())
-                Assert.False(AppHost.Ui(Function() AppHost.MainForm.LabelTelnetON.Visible))
             End Using
         Finally
+            AppHost.Ui(Sub() AppHost.MainForm.DisconnectToolStripMenuItem.PerformClick())
             server.Stop()
         End Try
+        Assert.False(AppHost.Ui(Function() AppHost.MainForm.LabelTelnetON.Visible))
     End Sub
 
     <Fact>
@@ -75,11 +75,11 @@ Public Class InputTests
             AppHost.Ui(Sub() AppHost.MainForm.ConnectToolStripMenuItem.PerformClick())
             Using client = server.AcceptTcpClient(), stream = client.GetStream()
                 stream.Write(KissFrame, 0, KissFrame.Length)
-                AppHost.WaitFor(Function() AppHost.Row("K7JISS-1") IsNot Nothing, "the KISS frame in the grid")
+                AppHost.WaitForRow("K7JISS-1")
                 Assert.Equal("K7JISS-1>APRS:!4903.50N/07201.75W-kiss", AppHost.Ui(Function() AppHost.MainForm.TextBox_ComString.Text))
-                AppHost.Ui(Sub() AppHost.MainForm.DisconnectToolStripMenuItem.PerformClick())
             End Using
         Finally
+            AppHost.Ui(Sub() AppHost.MainForm.DisconnectToolStripMenuItem.PerformClick())
             server.Stop()
             AppHost.Configure(Sub(c) c.ChkbxTelnetKiss.Checked = False)
         End Try
@@ -95,7 +95,7 @@ Public Class InputTests
         AppHost.Configure(Sub(c) c.CheckBox_KISSmode.Checked = True)
         Try
             AppHost.MainForm.SerialPort_A_DataReceived(New FakeSerialPort(KissFrame), Nothing)
-            AppHost.WaitFor(Function() AppHost.Row("K7JISS-1") IsNot Nothing, "the serial KISS frame in the grid")
+            AppHost.WaitForRow("K7JISS-1")
         Finally
             AppHost.Configure(Sub(c) c.CheckBox_KISSmode.Checked = False)
         End Try
