@@ -65,10 +65,26 @@ Public Class MapTests
                        End Sub)
             AppHost.WaitFor(Function() AppHost.Ui(Function() AppHost.MainForm.TextBoxPGMmessage.Text.Contains("is not running")), "the countdown to post")
             Assert.InRange(AppHost.Ui(Function() CInt(AppHost.MainForm.LabelMapImportCountdownbox.Text)), 58, 60)
+            AppHost.Ui(Sub()
+                           Raise(AppHost.MainForm, "OnDeactivate")
+                           Assert.True(AppHost.MainForm.LabelHold.Visible)
+                           Assert.False(AppHost.MainForm.TimerAutoImportCountdownbox.Enabled)
+                           Raise(AppHost.MainForm, "OnActivated")
+                           Assert.False(AppHost.MainForm.LabelHold.Visible)
+                           Assert.True(AppHost.MainForm.TimerAutoImportCountdownbox.Enabled)
+                       End Sub)
         Finally
             AppHost.Configure(Sub(c) c.RadioButtonStopMacro.Checked = True)
         End Try
-        Assert.False(AppHost.Ui(Function() AppHost.MainForm.TimerAutoImportCountdownbox.Enabled Or AppHost.MainForm.LabelMapImportCountdownbox.Visible))
+        AppHost.Ui(Sub()
+                       Raise(AppHost.MainForm, "OnActivated")
+                       Assert.False(AppHost.MainForm.TimerAutoImportCountdownbox.Enabled Or AppHost.MainForm.LabelMapImportCountdownbox.Visible)
+                   End Sub)
+    End Sub
+
+    ''' <summary>What the window system does when the user switches programs.</summary>
+    Private Shared Sub Raise(ByVal window As Form, ByVal handler As String)
+        GetType(Form).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(window, {EventArgs.Empty})
     End Sub
 
     <Fact>

@@ -85,6 +85,21 @@ Public Class ProcessingTests
     End Sub
 
     <Fact>
+    Public Sub TheDebugLogKeepsEachRawStringAndItsDecodedLine()
+        AppHost.FreshStart(Function(c) c.RadioButtonTurnOffAllMapPosting)
+        AppHost.Configure(Sub(c) c.CheckBox_LogFileSaving.Checked = True)
+        Try
+            AppHost.Receive("K7LOG>APRS:!4903.50N/07201.75W-")
+        Finally
+            AppHost.Configure(Sub(c) c.CheckBox_LogFileSaving.Checked = False)
+        End Try
+        Dim log = AppHost.DataFile("dmapperlog.txt")
+        Assert.Equal(2, log.Length)
+        Assert.EndsWith(" K7LOG>APRS:!4903.50N/07201.75W-", log(0))
+        Assert.StartsWith("49.0583,-72.0292,", log(1))
+    End Sub
+
+    <Fact>
     Public Sub ASelectedLineHoldsTheListUntilResumeIsClicked()
         AppHost.FreshStart(Function(c) c.RadioButtonTurnOffAllMapPosting)
         AppHost.Receive(Enumerable.Range(1, 30).Select(Function(n) "K7SCR>APRS:>line " & n).ToArray())

@@ -18,6 +18,8 @@ Public Class StartTests
                        Dim grid = AppHost.MainForm.DataGridView1
                        Assert.Equal({"A", "B", "C", "D", "E", "F", "G", "H"}, grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("Letter").Value)))
                        Assert.False(grid.AllowUserToAddRows)
+                       Dim tips = CType(GetType(Dmapper3Form1).GetField("tooltip1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(AppHost.MainForm), ToolTip)
+                       Assert.Equal("INCOMING STRING box displays the raw incoming data strings.", tips.GetToolTip(AppHost.MainForm.TextBox_ComString))
                    End Sub)
     End Sub
 End Class
