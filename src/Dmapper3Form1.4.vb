@@ -227,6 +227,8 @@ Partial Public Class Dmapper3Form1
             DataGridView1.Rows(row).Cells("Letter").Value = Chr(Asc("A") + row)
             DataGridView1.Rows(row).Cells("Callsign").Style.BackColor = rowcolors(row)
             DataGridView1.Rows(row).Cells("Callsign").Style.ForeColor = Color.White
+            ' The row's height takes in its divider, so the text still shows above the divider.
+            DataGridView1.Rows(row).Height = DataGridView1.RowTemplate.Height + DataGridView1.RowTemplate.DividerHeight
         Next
         restoreActiveSettings("Callsign", "ActiveCallsigns")
         restoreActiveSettings("Tracking ON", "ActiveTrackingON")

@@ -216,6 +216,7 @@ Partial Public Class Dmapper3Form1
             Else
                 My.Settings.RegValid = False
                 LabelPleaseRegisterNotice.Visible = True
+                LabelRegisteredTo.Text = "Unregistered"
                 MsgBox("INVALID or MISSING DMAPPER REGISTRATION" & ControlChars.CrLf & ControlChars.CrLf & "Some features may be limited or not available." & ControlChars.CrLf & ControlChars.CrLf & "Beta testers can use their Dmapper2 registration", MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, "Dmapper Registration Check")
             End If
         Catch ex As Exception

@@ -135,7 +135,7 @@ Public Class ConfigTests
                        Assert.False(Settings.RegValid)
                        Assert.Equal("Test User", Settings.licensekeyname)
                        Assert.True(AppHost.MainForm.LabelPleaseRegisterNotice.Visible)
-                       Assert.DoesNotContain("Registered to", AppHost.MainForm.LabelRegisteredTo.Text)
+                       Assert.Matches("^Unregistered \(This beta version expires in 109[45] days\.\)$", AppHost.MainForm.LabelRegisteredTo.Text)
                    End Sub)
     End Sub
 End Class
