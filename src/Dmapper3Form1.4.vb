@@ -275,10 +275,11 @@ Partial Public Class Dmapper3Form1
     ''' Heard cell.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        For Each row As DataGridViewRow In DataGridView1.Rows
-            If row.Cells("Last Heard").Value <> "" Then
-                If (Now - CDate(row.Cells("Last Heard").Value)).TotalMinutes > NumericUpDownOverdueMins.Value Then row.Cells("Last Heard").Style.BackColor = Color.Yellow
-            End If
+        ' rowlicense counts the rows SetupCells made; a form that never loaded has none.
+        For row As Integer = 0 To rowlicense - 1
+            With DataGridView1.Rows(row).Cells("Last Heard")
+                If .Value <> "" AndAlso (Now - CDate(.Value)).TotalMinutes > NumericUpDownOverdueMins.Value Then .Style.BackColor = Color.Yellow
+            End With
         Next
     End Sub
 

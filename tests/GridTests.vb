@@ -85,5 +85,11 @@ Public Class GridTests
         Finally
             AppHost.Ui(Sub() AppHost.MainForm.Timer1.Interval = 15000)
         End Try
+        ' A window that never loaded (the grid module keeps one) has no rows for its timer to colour.
+        AppHost.Ui(Sub()
+                       Using unloaded As New Dmapper3Form1
+                           GetType(Dmapper3Form1).GetMethod("Timer1_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(unloaded, {Nothing, EventArgs.Empty})
+                       End Using
+                   End Sub)
     End Sub
 End Class
