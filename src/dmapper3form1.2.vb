@@ -87,12 +87,12 @@ Partial Public Class Dmapper3Form1
     End Sub
     ''''''' UPGRADE my settings if new version ''''''''''''''''''''''''''''''''''''''''
     Sub UpgradeMySettings()
-        ' MustUpgrade is saved as False with the other settings on exit, after the previous
-        ' settings have been copied, so this runs only on the first start of a new version. A save
-        ' here, before the settings are read, would store every default as blank.
+        ' MustUpgrade is saved as False once the previous settings have been copied, so this runs
+        ' only on the first start of a new version.
         If My.Settings.MustUpgrade Then
             My.Settings.Upgrade()
             My.Settings.MustUpgrade = False
+            My.Settings.Save()
         End If
     End Sub
 

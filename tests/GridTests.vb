@@ -18,6 +18,12 @@ Public Class GridTests
                                   End Function)
         Assert.Equal("K7SAVE|Base camp|X", restored(2))
         Assert.Equal("||", restored(0))
+        ' The stored file keeps the settings still at their defaults too, so the next start can read them.
+        Dim stored = Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "user.config", SearchOption.AllDirectories).Single()
+        Dim setting = Function(name As String) Xml.Linq.XDocument.Load(stored).Descendants("setting").Single(Function(x) x.Attribute("name").Value = name).Element("value").Value
+        Assert.Equal(",,K7SAVE,,,,,,", setting("ActiveCallsigns"))
+        Assert.Equal("True", setting("TestVersion"))
+        Assert.Equal("10", setting("OverdueMinutes"))
     End Sub
 
     <Fact>
