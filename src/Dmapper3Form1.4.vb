@@ -135,16 +135,26 @@ Partial Public Class Dmapper3Form1
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Puts back the window and the grid where the other two views found them (kept in the Tags),
+    ''' and the designer's colour and title.
+    ''' </summary>
     Private Sub DefaultScreenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultScreenToolStripMenuItem.Click
+        If TopMost Then Bounds = Tag
         TopMost = False
-        DataGridView1.Dock = DockStyle.None
+        If DataGridView1.Tag IsNot Nothing Then
+            DataGridView1.Bounds = DataGridView1.Tag
+            DataGridView1.SendToBack()
+            DataGridView1.Tag = Nothing
+        End If
         BackColor = Color.Teal
-        ClientSize = New Size(1172, 602)
         LoadConfiguration()
     End Sub
 
     Private Sub DataRowsOnlyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataRowsOnlyToolStripMenuItem.Click
-        DataGridView1.Dock = DockStyle.Fill
+        If DataGridView1.Tag Is Nothing Then DataGridView1.Tag = DataGridView1.Bounds
+        ' Anchored on all sides, the grid keeps filling the window below the toolbar.
+        DataGridView1.SetBounds(0, ToolStrip1.Bottom, ClientSize.Width, ClientSize.Height - ToolStrip1.Bottom)
         DataGridView1.BringToFront()
     End Sub
 
@@ -153,6 +163,7 @@ Partial Public Class Dmapper3Form1
     ''' </summary>
     Private Sub MiniViewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MiniViewToolStripMenuItem.Click
         Dim miniview As New FormSettings
+        If Not TopMost Then Tag = Bounds
         TopMost = True
         Size = miniview.FormSize
         Location = miniview.FormLocation

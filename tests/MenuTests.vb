@@ -21,22 +21,25 @@ Public Class MenuTests
 
     <Fact>
     Public Sub ViewItemsGiveTheirLayouts()
+        Dim main = AppHost.MainForm
+        Dim before = AppHost.Ui(Function() New Object() {main.Text, main.Bounds, main.DataGridView1.Bounds})
+        AppHost.Ui(Sub() main.DataRowsOnlyToolStripMenuItem.PerformClick())
         AppHost.Ui(Sub()
-                       Dim main = AppHost.MainForm
-                       Dim title = main.Text
-                       main.DataRowsOnlyToolStripMenuItem.PerformClick()
-                       Assert.Equal(DockStyle.Fill, main.DataGridView1.Dock)
-                       Assert.Equal(main.ClientSize.Width, main.DataGridView1.Width)
+                       Assert.Equal(New Rectangle(0, main.ToolStrip1.Bottom, main.ClientSize.Width, main.ClientSize.Height - main.ToolStrip1.Bottom), main.DataGridView1.Bounds)
+                       Assert.Same(main.DataGridView1, main.Controls(0))
                        main.MiniViewToolStripMenuItem.PerformClick()
+                   End Sub)
+        AppHost.Ui(Sub()
                        Assert.True(main.TopMost)
                        Assert.Equal(New Size(225, 200), main.Size)
                        Assert.Equal(Color.LightGray, main.BackColor)
                        main.DefaultScreenToolStripMenuItem.PerformClick()
+                   End Sub)
+        AppHost.Ui(Sub()
                        Assert.False(main.TopMost)
-                       Assert.Equal(New Size(1172, 602), main.ClientSize)
-                       Assert.Equal(DockStyle.None, main.DataGridView1.Dock)
+                       Assert.Equal(before, {main.Text, main.Bounds, main.DataGridView1.Bounds})
+                       Assert.Same(main.LabelPleaseRegisterNotice, main.GetChildAtPoint(main.LabelPleaseRegisterNotice.Location + New Size(5, 5)))
                        Assert.Equal(Color.Teal, main.BackColor)
-                       Assert.Equal(title, main.Text)
                    End Sub)
     End Sub
 
