@@ -232,7 +232,6 @@ Partial Public Class Dmapper3Form1
         Next
         rowlicense = rowcolors.Length
         DataGridView1.AllowUserToAddRows = False
-        DataGridView1.Rows.Clear()
         For row As Integer = 0 To rowlicense - 1
             DataGridView1.Rows.Add()
             DataGridView1.Rows(row).Cells("Letter").Value = Chr(Asc("A") + row)
