@@ -43,46 +43,25 @@ Public Class InputTests
 
     <Fact>
     Public Sub TelnetLogsInAndItsLinesReachTheGrid()
-        AppHost.FreshStart(Function(c) c.RadioButtonTurnOffAllMapPosting)
-        Dim server As New TcpListener(IPAddress.Loopback, 0)
-        server.Start()
-        Try
-            UseTelnetServer(server, False)
-            AppHost.Ui(Sub() AppHost.MainForm.ConnectToolStripMenuItem.PerformClick())
-            Using client = server.AcceptTcpClient(), stream = client.GetStream()
-                Dim login = New StreamReader(stream).ReadLine()
-                Assert.StartsWith("user None pass -1 vers Dmapper3 Ver3.0.0.0 filter a/50/-130/40/-115", login)
-                Dim feed = Text.Encoding.ASCII.GetBytes("K7TN1>APRS,TCPIP*:!4903.50N/07201.75W-" & vbCrLf & "K7TN2>APRS,TCPIP*:@092345z4530.00N/12230.00W>" & vbLf)
-                stream.Write(feed, 0, feed.Length)
-                AppHost.WaitForRow("K7TN2")
-                Assert.Equal("49.0583/-72.0292", AppHost.Row("K7TN1").Cells("Lat/Long (Decimal Degs)").Value)
-                Assert.True(AppHost.Ui(Function() AppHost.MainForm.LabelTelnetON.Visible))
-            End Using
-        Finally
-            AppHost.Ui(Sub() AppHost.MainForm.DisconnectToolStripMenuItem.PerformClick())
-            server.Stop()
-        End Try
+        TelnetSession(False, Sub(stream)
+                                 Dim login = New StreamReader(stream).ReadLine()
+                                 Assert.StartsWith("user None pass -1 vers Dmapper3 Ver3.0.0.0 filter a/50/-130/40/-115", login)
+                                 Dim feed = Text.Encoding.ASCII.GetBytes("K7TN1>APRS,TCPIP*:!4903.50N/07201.75W-" & vbCrLf & "K7TN2>APRS,TCPIP*:@092345z4530.00N/12230.00W>" & vbLf)
+                                 stream.Write(feed, 0, feed.Length)
+                                 AppHost.WaitForRow("K7TN2")
+                                 Assert.Equal("49.0583/-72.0292", AppHost.Row("K7TN1").Cells("Lat/Long (Decimal Degs)").Value)
+                                 Assert.True(AppHost.Ui(Function() AppHost.MainForm.LabelTelnetON.Visible))
+                             End Sub)
         Assert.False(AppHost.Ui(Function() AppHost.MainForm.LabelTelnetON.Visible))
     End Sub
 
     <Fact>
     Public Sub TelnetKissFramesAreDecodedToSourceDestinationAndText()
-        AppHost.FreshStart(Function(c) c.RadioButtonTurnOffAllMapPosting)
-        Dim server As New TcpListener(IPAddress.Loopback, 0)
-        server.Start()
-        Try
-            UseTelnetServer(server, True)
-            AppHost.Ui(Sub() AppHost.MainForm.ConnectToolStripMenuItem.PerformClick())
-            Using client = server.AcceptTcpClient(), stream = client.GetStream()
-                stream.Write(KissFrame, 0, KissFrame.Length)
-                AppHost.WaitForRow("K7JISS-1")
-                Assert.Equal("K7JISS-1>APRS:!4903.50N/07201.75W-kiss", AppHost.Ui(Function() AppHost.MainForm.TextBox_ComString.Text))
-            End Using
-        Finally
-            AppHost.Ui(Sub() AppHost.MainForm.DisconnectToolStripMenuItem.PerformClick())
-            server.Stop()
-            AppHost.Configure(Sub(c) c.ChkbxTelnetKiss.Checked = False)
-        End Try
+        TelnetSession(True, Sub(stream)
+                                stream.Write(KissFrame, 0, KissFrame.Length)
+                                AppHost.WaitForRow("K7JISS-1")
+                                Assert.Equal("K7JISS-1>APRS:!4903.50N/07201.75W-kiss", AppHost.Ui(Function() AppHost.MainForm.TextBox_ComString.Text))
+                            End Sub)
     End Sub
 
     <Fact>
@@ -115,12 +94,29 @@ Public Class InputTests
         End Try
     End Sub
 
-    Private Shared Sub UseTelnetServer(ByVal server As TcpListener, ByVal kiss As Boolean)
-        AppHost.Configure(Sub(c)
-                              c.ComboBoxTelnetURL.Text = "127.0.0.1"
-                              c.ComboBoxTelnetPort.Text = CType(server.LocalEndpoint, IPEndPoint).Port.ToString()
-                              c.ChkbxTelnetKiss.Checked = kiss
-                          End Sub)
+    ''' <summary>
+    ''' Points Config's Telnet tab at a server of the test's own on 127.0.0.1, connects from the File
+    ''' menu, lets the test talk as the server, then disconnects.
+    ''' </summary>
+    Private Shared Sub TelnetSession(ByVal kiss As Boolean, ByVal talk As Action(Of NetworkStream))
+        AppHost.FreshStart(Function(c) c.RadioButtonTurnOffAllMapPosting)
+        Dim server As New TcpListener(IPAddress.Loopback, 0)
+        server.Start()
+        Try
+            AppHost.Configure(Sub(c)
+                                  c.ComboBoxTelnetURL.Text = "127.0.0.1"
+                                  c.ComboBoxTelnetPort.Text = CType(server.LocalEndpoint, IPEndPoint).Port.ToString()
+                                  c.ChkbxTelnetKiss.Checked = kiss
+                              End Sub)
+            AppHost.Ui(Sub() AppHost.MainForm.ConnectToolStripMenuItem.PerformClick())
+            Using client = server.AcceptTcpClient(), stream = client.GetStream()
+                talk(stream)
+            End Using
+        Finally
+            AppHost.Ui(Sub() AppHost.MainForm.DisconnectToolStripMenuItem.PerformClick())
+            server.Stop()
+            If kiss Then AppHost.Configure(Sub(c) c.ChkbxTelnetKiss.Checked = False)
+        End Try
     End Sub
 
     ''' <summary>Stands for the serial port that SerialPort_A_DataReceived reads late-bound.</summary>
