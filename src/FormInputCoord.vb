@@ -297,10 +297,11 @@ Public Class FormInputCoord
         If Me.txtLatMinutes.Visible = False Then  'First tests to see if minutes input is collapsed
             'if we are using only the Degrees input, then go here and value needs to be converted to decimal degrees string for processing.
 
-            TxtLatDegrees.Text = Format(Val(TxtLatDegrees.Text), "##0.00")
-            ' Rounding to two places gives Format the point that InStr looks for below. It also
-            ' limits precision: 45.2356 becomes 45.24.
-            txtLongDegrees.Text = Format(Val(txtLongDegrees.Text), "##0.00")
+            TxtLatDegrees.Text = Format(Val(TxtLatDegrees.Text), "#00.00")
+            ' Rounding to two places gives Format the point that InStr looks for below, and the
+            ' zeros give APRS's 2-digit latitude and 3-digit longitude degrees. It also limits
+            ' precision: 45.2356 becomes 45.24.
+            txtLongDegrees.Text = Format(Val(txtLongDegrees.Text), "000.00")
 
             LatDegrees = Mid(TxtLatDegrees.Text, 1, (InStr(TxtLatDegrees.Text, ".") - 1))
             LongDegrees = Mid(txtLongDegrees.Text, 1, (InStr(txtLongDegrees.Text, ".") - 1))
@@ -309,21 +310,20 @@ Public Class FormInputCoord
             LatRemainder = Format(Val((Mid(TxtLatDegrees.Text, (InStr(TxtLatDegrees.Text, ".") + 0), Len(TxtLatDegrees.Text)) * 60)), "#00.00")
             LongRemainder = Format(Val((Mid(txtLongDegrees.Text, (InStr(txtLongDegrees.Text, ".") + 0), Len(txtLongDegrees.Text)) * 60)), "#00.00")
 
-            ' 45.25 N and 122.5 W give "4515.00N/12230.00W". Degrees are not zero-padded, so 5.5
-            ' gives "530.00".
+            ' 45.25 N and 122.5 W give "4515.00N/12230.00W"; 5.5 gives "0530.00".
             CoordinateString = LatDegrees & LatRemainder & txtLatitudeNS.Text & "/" & LongDegrees & LongRemainder & (txtLongEW.Text)
 
             Debug.Print("CoordinateString:" & CoordinateString)
             'then build a coordinate string from the decimal degree info
         ElseIf txtLatMinutes.Visible = True And txtLatSeconds.Visible = False Then
             'if seconds are not being used, then build coordinate string from decimal minutes input
-            CoordinateString = TxtLatDegrees.Text & Format(Val((txtLatMinutes.Text)), "00.00") & txtLatitudeNS.Text & "/" & txtLongDegrees.Text & Format(Val((txtLongMinutes.Text)), "00.00") & txtLongEW.Text
+            CoordinateString = Format(Val(TxtLatDegrees.Text), "00") & Format(Val((txtLatMinutes.Text)), "00.00") & txtLatitudeNS.Text & "/" & Format(Val(txtLongDegrees.Text), "000") & Format(Val((txtLongMinutes.Text)), "00.00") & txtLongEW.Text
             Debug.Print("CoordinateString:" & CoordinateString)
 
         Else
             'if all of the minutes and seconds boxes are being used then send the string on processing
             'NOTE: using format to insure leading zero if input is below 10
-            CoordinateString = TxtLatDegrees.Text & Format(Val(txtLatMinutes.Text) + (Val(txtLatSeconds.Text) / 60), "00.00") & txtLatitudeNS.Text & "/" & txtLongDegrees.Text & Format(Val(txtLongMinutes.Text) + (Val(txtLongSeconds.Text) / 60), "00.00") & txtLongEW.Text
+            CoordinateString = Format(Val(TxtLatDegrees.Text), "00") & Format(Val(txtLatMinutes.Text) + (Val(txtLatSeconds.Text) / 60), "00.00") & txtLatitudeNS.Text & "/" & Format(Val(txtLongDegrees.Text), "000") & Format(Val(txtLongMinutes.Text) + (Val(txtLongSeconds.Text) / 60), "00.00") & txtLongEW.Text
             ' Seconds are folded into decimal minutes. The defaults 45 27 09 N and 122 51 21 W
             ' give "4527.15N/12251.35W".
             Debug.Print("CoordinateString:" & CoordinateString)

@@ -21,6 +21,27 @@ Public Class InputTests
         Assert.Equal("UNIT1>:!4527.15N/12251.35W/Dmapper Manual Entry", AppHost.Ui(Function() AppHost.MainForm.TextBox_ComString.Text))
     End Sub
 
+    ''' <summary>Degrees-minutes-seconds, decimal degrees (a "." typed in a degrees box) and decimal minutes (one typed in a minutes box).</summary>
+    <Theory>
+    <InlineData("44", "30", "00", "73", "15", "36", "")>
+    <InlineData("44.5", "", "", "73.26", "", "", "TxtLatDegrees")>
+    <InlineData("44", "30.00", "", "73", "15.60", "", "txtLatMinutes")>
+    Public Sub ManualCoordinatesKeepAprsDegreeColumnsInEveryEntryMode(ByVal latdeg As String, ByVal latmin As String, ByVal latsec As String, ByVal longdeg As String, ByVal longmin As String, ByVal longsec As String, ByVal pointtypedin As String)
+        AppHost.FreshStart(Function(c) c.RadioButtonTurnOffAllMapPosting)
+        AppHost.Ui(Sub()
+                       AppHost.MainForm.BtnInputCoords.PerformClick()
+                       Dim coords = Dmapper3.My.MyProject.Forms.FormInputCoord
+                       If pointtypedin <> "" Then coords.GetType().GetMethod("checkkeydown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(coords, {coords.Controls.Find(pointtypedin, True).First(), New KeyPressEventArgs("."c)})
+                       coords.TxtLatDegrees.Text = latdeg : coords.txtLatMinutes.Text = latmin : coords.txtLatSeconds.Text = latsec
+                       coords.txtLongDegrees.Text = longdeg : coords.txtLongMinutes.Text = longmin : coords.txtLongSeconds.Text = longsec
+                       coords.txtLatitudeNS.Text = "N" : coords.txtLongEW.Text = "W" : coords.txtCoordName.Text = "BASE1"
+                       coords.btnCoordSave.PerformClick()
+                   End Sub)
+        AppHost.Receive()
+        Assert.Equal("BASE1>:!4430.00N/07315.60W/Dmapper Manual Entry", AppHost.Ui(Function() AppHost.MainForm.TextBox_ComString.Text))
+        Assert.Equal("44.5000/-73.2600", AppHost.Row("BASE1").Cells("Lat/Long (Decimal Degs)").Value)
+    End Sub
+
     <Theory>
     <InlineData("TxtLatDegrees", "91", "Degrees cannot exceed 90. CONFIRM COORDINATE.")>
     <InlineData("txtCoordName", "", "ENTER A <<NAME>> FOR THE MARKER")>
