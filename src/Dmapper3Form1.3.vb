@@ -72,7 +72,12 @@ Partial Public Class Dmapper3Form1
 
     Public Sub SaveAllSettings()
         'save the active files
+        ' As in SortEvent_Click, the "ALL" row gets its own letter back (kept in Tag) before sorting.
+        For Each row As DataGridViewRow In DataGridView1.Rows
+            If row.Cells("Letter").Value = "ALL" Then row.Cells("Letter").Value = row.Cells("Letter").Tag
+        Next
         DataGridView1.Sort(DataGridView1.Columns("Letter"), System.ComponentModel.ListSortDirection.Ascending)
+        captureAllLabel()
         saveActiveSettings("Callsign", "ActiveCallsigns")
         saveActiveSettings("Tracking ON", "ActiveTrackingON")
         saveActiveSettings("Tactical Name", "ActiveTactical")

@@ -70,6 +70,10 @@ Public Class GridTests
                        End Sub)
             Assert.Equal({"A", "B", "C", "D", "E", "F", "G", "ALL"}, letters())
             Assert.Equal("K7LATE", AppHost.Ui(Function() AppHost.MainForm.DataGridView1.Rows(7).Cells("Callsign").Value))
+            ' The exit save keeps the rows in letter order, so the next start puts each callsign back in its row.
+            AppHost.Ui(Sub() AppHost.MainForm.SaveAllSettings())
+            Assert.Equal("K7RW1,K7RW2,K7RW3,K7RW4,K7RW5,K7RW6,K7RW7,K7LATE,", Dmapper3.My.MySettings.Default.ActiveCallsigns)
+            Assert.Equal("ALL", letters()(7))
         Finally
             AppHost.Configure(Sub(c) c.CheckBoxCaptureAll.Checked = False)
         End Try
