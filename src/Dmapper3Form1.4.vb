@@ -291,6 +291,8 @@ Partial Public Class Dmapper3Form1
                 If .Value <> "" AndAlso (Now - CDate(.Value)).TotalMinutes > NumericUpDownOverdueMins.Value Then .Style.BackColor = Color.Yellow
             End With
         Next
+        ' Mono does not repaint the grid for a style change alone.
+        DataGridView1.Invalidate()
     End Sub
 
     ''' <summary>
