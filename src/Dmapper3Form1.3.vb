@@ -701,12 +701,14 @@ kissframecomplete:
             Debug.Print("....KISSCALLSIGN:" & kisscallsign)
 
             Dim kisscallsignID As String = ""
-            ' For example, an SSID byte of 228 gives 228/2−112 = 2, shown as "-2". A byte of 98
-            ' gives 98/2−48 = 1, shown as "-1". Values outside both ranges add no suffix.
-            If kissarrayd(15) > 224 And kissarrayd(15) < 244 Then
-                kisscallsignID = "-" & (kissarrayd(15) / 2 - 112)
-            ElseIf kissarrayd(15) > 96 And kissarrayd(15) < 116 Then
-                kisscallsignID = "-" & Format(kissarrayd(15) / 2 - 48, "#0")
+            ' The SSID is bits 1-4; bit 0 only marks the last address, and the integer division
+            ' drops it. For example, an SSID byte of 228 gives 228\2−112 = 2, shown as "-2". A byte
+            ' of 98 (or 99) gives 98\2−48 = 1, shown as "-1". SSID 0 (96, 97, 224, 225) and values
+            ' outside both ranges add no suffix.
+            If kissarrayd(15) > 225 And kissarrayd(15) < 244 Then
+                kisscallsignID = "-" & (kissarrayd(15) \ 2 - 112)
+            ElseIf kissarrayd(15) > 97 And kissarrayd(15) < 116 Then
+                kisscallsignID = "-" & Format(kissarrayd(15) \ 2 - 48, "#0")
             End If
 
             Dim kissdestinationcall As String = Chr(kissarrayd(2) / 2) + Chr(kissarrayd(3) / 2) + Chr(kissarrayd(4) / 2) + Chr(kissarrayd(5) / 2) + Chr(kissarrayd(6) / 2) + Chr(kissarrayd(7) / 2)

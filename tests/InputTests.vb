@@ -3,7 +3,10 @@ Imports System.Net.Sockets
 
 <Collection("Dmapper3")>
 Public Class InputTests
-    Private Shared ReadOnly KissFrame As Byte() = New Byte() {&HC0, 0, &H82, &HA0, &HA4, &HA6, &H40, &H40, &H60, &H96, &H6E, &H94, &H92, &HA6, &HA6, &H62, 3, &HF0}.Concat(Text.Encoding.ASCII.GetBytes("!4903.50N/07201.75W-kiss")).Concat({CByte(&HC0)}).ToArray()
+    ''' <summary>A frame from K7JISS with this SSID byte; &amp;H63 is SSID 1 with the end-of-address bit a TNC sets.</summary>
+    Private Shared Function KissFrame(Optional ByVal ssid As Byte = &H63) As Byte()
+        Return New Byte() {&HC0, 0, &H82, &HA0, &HA4, &HA6, &H40, &H40, &H60, &H96, &H6E, &H94, &H92, &HA6, &HA6, ssid, 3, &HF0}.Concat(Text.Encoding.ASCII.GetBytes("!4903.50N/07201.75W-kiss")).Concat({CByte(&HC0)}).ToArray()
+    End Function
 
     <Fact>
     Public Sub ManualCoordinatesAreQueuedAndTakeARow()
@@ -79,7 +82,7 @@ Public Class InputTests
     <Fact>
     Public Sub TelnetKissFramesAreDecodedToSourceDestinationAndText()
         TelnetSession(True, Sub(stream)
-                                stream.Write(KissFrame, 0, KissFrame.Length)
+                                stream.Write(KissFrame(), 0, KissFrame().Length)
                                 AppHost.WaitForRow("K7JISS-1")
                                 Assert.Equal("K7JISS-1>APRS:!4903.50N/07201.75W-kiss", AppHost.Ui(Function() AppHost.MainForm.TextBox_ComString.Text))
                             End Sub)
@@ -94,8 +97,11 @@ Public Class InputTests
 
         AppHost.Configure(Sub(c) c.CheckBox_KISSmode.Checked = True)
         Try
-            AppHost.MainForm.SerialPort_A_DataReceived(New FakeSerialPort(KissFrame), Nothing)
+            AppHost.MainForm.SerialPort_A_DataReceived(New FakeSerialPort(KissFrame()), Nothing)
             AppHost.WaitForRow("K7JISS-1")
+            ' SSID 0 with the end bit (&H61) gives no suffix.
+            AppHost.MainForm.SerialPort_A_DataReceived(New FakeSerialPort(KissFrame(&H61)), Nothing)
+            AppHost.WaitForRow("K7JISS")
         Finally
             AppHost.Configure(Sub(c) c.CheckBox_KISSmode.Checked = False)
         End Try
