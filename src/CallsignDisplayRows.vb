@@ -19,6 +19,7 @@ Module CallsignDisplayRows
     ''' </summary>
     Public Sub callsignsreceived(ByVal stringarray As System.Array, ByRef posted As Boolean, ByRef trackit As Boolean, ByRef rowcolor As Color)
         searchCellContents(stringarray)
+        posted = CallsignDisplayRows.posted : trackit = CallsignDisplayRows.trackit : rowcolor = CallsignDisplayRows.rowcolor
         System.Windows.Forms.Application.DoEvents()
     End Sub
 
@@ -73,7 +74,9 @@ Module CallsignDisplayRows
                             ' the re-sort are all skipped.
                             If My.Settings.CaptureAll = False Then Exit Sub
 
-                            postToDefaultCell(stringarray)
+                            ' RowCount comes back as the "ALL" row, or past the last row when there is none.
+                            postToDefaultCell(stringarray, RowCount)
+                            If RowCount > .Rows.Count - 1 Then Exit Sub
                             postedLetter = CStr(.Rows(RowCount).Cells("Letter").Value)
 
                             posted = True
@@ -128,9 +131,9 @@ Module CallsignDisplayRows
     ''' Only the first row with "ALL" in Letter is written; if there is none, the report is not
     ''' posted.
     ''' </summary>
-    Sub postToDefaultCell(ByVal stringarray As System.Array)
+    Sub postToDefaultCell(ByVal stringarray As System.Array, ByRef RowCount As Integer)
         'will post data in the first row with the "ALL" entry in column "Letter"
-        Dim RowCount = 0
+        RowCount = 0
         While RowCount <= Dmapper3Form1.DataGridView1.Rows.Count - 1
             If Dmapper3Form1.DataGridView1.Rows(RowCount).Cells("Letter").Value = "ALL" Then
                 With Dmapper3Form1.DataGridView1.Rows(RowCount)

@@ -211,9 +211,9 @@ Partial Public Class Dmapper3Form1
                     cell = Nothing
                 Next
                 DataGridView1.Sort(DataGridView1.Columns("Letter"), System.ComponentModel.ListSortDirection.Ascending)
-                ' After the ascending sort, whichever row ends up last is labelled "ALL", keeping
-                ' that label at the bottom.
-                DataGridView1.Rows(rowlicense - 1).Cells("letter").Value = "ALL"
+                ' After the ascending sort, whichever row ends up last is labelled "ALL", its own
+                ' letter kept in Tag, keeping that label at the bottom.
+                captureAllLabel()
             End If
             Application.DoEvents()
         End If

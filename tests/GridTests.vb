@@ -44,6 +44,13 @@ Public Class GridTests
         AppHost.Receive("K7MOVE>APRS:!4904.50N/07201.75W-")
         Assert.Equal(Color.Green, heard())
         Assert.Equal("49.0750/-72.0292", AppHost.Row("K7MOVE").Cells("Lat/Long (Decimal Degs)").Value)
+        ' A caller's own variables get the results too: posted, and the colour of row C.
+        Dim results = AppHost.Ui(Function()
+                                     Dim posted As Boolean, trackit As Boolean, rowcolor As Color
+                                     callsignsreceived(New String() {"K7OWN", "49.0", "-72.0"}, posted, trackit, rowcolor)
+                                     Return New Object() {posted, rowcolor}
+                                 End Function)
+        Assert.Equal(New Object() {True, Color.Green}, results)
     End Sub
 
     <Fact>
@@ -54,30 +61,37 @@ Public Class GridTests
         Assert.Null(AppHost.Row("K7LATE"))
         Assert.Contains("No free row", AppHost.Ui(Function() AppHost.MainForm.TextBoxPGMmessage.Text))
 
+        Dim grid = AppHost.MainForm.DataGridView1
+        Dim sortDescending = Sub() AppHost.Ui(Sub() grid.Sort(grid.Columns("Letter"), System.ComponentModel.ListSortDirection.Descending))
+        ' Turned on while the rows are sorted H..A, Capture All labels the last row, A.
+        sortDescending()
         AppHost.Configure(Sub(c) c.CheckBoxCaptureAll.Checked = True)
         Try
-            Dim letters = Function() AppHost.Ui(Function() AppHost.MainForm.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("Letter").Value)).ToArray())
+            Dim letters = Function() AppHost.Ui(Function() grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("Letter").Value)).ToArray())
             Assert.Equal("ALL", letters()(7))
             AppHost.Receive("K7LATE>APRS:!4903.50N/07201.75W-")
             Assert.Equal("ALL", AppHost.Row("K7LATE").Cells("Letter").Value)
-            Assert.Null(AppHost.Row("K7RW8"))
+            Assert.Null(AppHost.Row("K7RW1"))
 
+            ' A click on the Letter header sorts A..H and moves the label to the last row, H.
             AppHost.Ui(Sub()
-                           Dim grid = AppHost.MainForm.DataGridView1
-                           grid.Sort(grid.Columns("Letter"), System.ComponentModel.ListSortDirection.Descending)
                            Dim click As New DataGridViewCellMouseEventArgs(2, -1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
                            grid.GetType().GetMethod("OnColumnHeaderMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {click})
                        End Sub)
             Assert.Equal({"A", "B", "C", "D", "E", "F", "G", "ALL"}, letters())
-            Assert.Equal("K7LATE", AppHost.Ui(Function() AppHost.MainForm.DataGridView1.Rows(7).Cells("Callsign").Value))
+            Assert.Equal("K7RW8", AppHost.Ui(Function() grid.Rows(7).Cells("Callsign").Value))
+            ' Where the ALL row does not sort last, a new station still takes it and is reported in it.
+            sortDescending()
+            AppHost.Receive("K7NEW>APRS:!4903.50N/07201.75W-")
+            Assert.Contains("K7NEW in row ALL", AppHost.Ui(Function() AppHost.MainForm.TextBoxPGMmessage.Text))
             ' The exit save keeps the rows in letter order, so the next start puts each callsign back in its row.
             AppHost.Ui(Sub() AppHost.MainForm.SaveAllSettings())
-            Assert.Equal("K7RW1,K7RW2,K7RW3,K7RW4,K7RW5,K7RW6,K7RW7,K7LATE,", Dmapper3.My.MySettings.Default.ActiveCallsigns)
+            Assert.Equal("K7LATE,K7RW2,K7RW3,K7RW4,K7RW5,K7RW6,K7RW7,K7NEW,", Dmapper3.My.MySettings.Default.ActiveCallsigns)
             Assert.Equal("ALL", letters()(7))
         Finally
             AppHost.Configure(Sub(c) c.CheckBoxCaptureAll.Checked = False)
         End Try
-        Assert.Equal("H", AppHost.Ui(Function() AppHost.MainForm.DataGridView1.Rows(7).Cells("Letter").Value))
+        Assert.Equal({"A", "B", "C", "D", "E", "F", "G", "H"}, AppHost.Ui(Function() grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("Letter").Value)).ToArray()))
     End Sub
 
     <Fact>
