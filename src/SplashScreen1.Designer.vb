@@ -42,9 +42,9 @@ Partial Class SplashScreen1
         Me.MainLayoutPanel.ColumnCount = 1
         Me.MainLayoutPanel.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 204.0!))
         Me.MainLayoutPanel.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 139.0!))
-        Me.MainLayoutPanel.Controls.Add(Me.DmapperSplashScreen, 1, 0)
-        Me.MainLayoutPanel.Controls.Add(Me.Copyright, 0, 1)
-        Me.MainLayoutPanel.Controls.Add(Me.Version, 2, 0)
+        Me.MainLayoutPanel.Controls.Add(Me.DmapperSplashScreen, 0, 0)
+        Me.MainLayoutPanel.Controls.Add(Me.Copyright, 0, 2)
+        Me.MainLayoutPanel.Controls.Add(Me.Version, 0, 1)
         Me.MainLayoutPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.MainLayoutPanel.Location = New System.Drawing.Point(0, 0)
         Me.MainLayoutPanel.Name = "MainLayoutPanel"

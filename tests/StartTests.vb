@@ -20,6 +20,11 @@ Public Class StartTests
                        Assert.False(grid.AllowUserToAddRows)
                        Dim tips = CType(GetType(Dmapper3Form1).GetField("tooltip1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(AppHost.MainForm), ToolTip)
                        Assert.Equal("INCOMING STRING box displays the raw incoming data strings.", tips.GetToolTip(AppHost.MainForm.TextBox_ComString))
+                       ' The splash has a row each for its title, version and copyright.
+                       Using splash As New SplashScreen1
+                           splash.Show()
+                           Assert.Equal({0, 1, 2}, {splash.DmapperSplashScreen, splash.Version, splash.Copyright}.Select(Function(c) splash.MainLayoutPanel.GetPositionFromControl(c).Row))
+                       End Using
                    End Sub)
     End Sub
 End Class
