@@ -14,11 +14,11 @@ Partial Public Class Dmapper3Form1
     ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles DeleteTheFilesUsedByOziExplorerToolStripMenuItem.Click
         Try
-            ' AllDialogs asks the user to confirm; with UICancelOption.DoNothing a cancel does not
-            ' throw, so "Files Deleted" still shows.
+            ' AllDialogs asks the user to confirm; a cancel throws, so "Files Deleted" shows only
+            ' after a delete.
             My.Computer.FileSystem.DeleteFile(datafilepath + "\dmapperOziBackup.wpt", _
                FileIO.UIOption.AllDialogs, FileIO.RecycleOption.SendToRecycleBin, _
-               FileIO.UICancelOption.DoNothing)
+               FileIO.UICancelOption.ThrowException)
             MsgBox("Files Deleted", MsgBoxStyle.Information)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information)
@@ -45,8 +45,9 @@ Partial Public Class Dmapper3Form1
      ByVal sender As Object, ByVal e As System.EventArgs) _
      Handles FreshStartDeleteAllTheDataFilesAboveToolStripMenuItem.Click
         ' Resume Next lets every remaining delete and the final message run even when some of the
-        ' files do not exist.
+        ' files do not exist; a file that is there and cannot be deleted is named in the message.
         On Error Resume Next
+        Dim failed As String = ""
         Dim response = MsgBox( _
            "Are you sure you want to delete all the data files and move them to the recycle bin?", _
            MsgBoxStyle.OkCancel)
@@ -63,7 +64,10 @@ Partial Public Class Dmapper3Form1
                     Exit For
                 Else
                     Debug.Print("Deleting: " & datafilepath + "\" + file2)
-                    My.Computer.FileSystem.DeleteFile(datafilepath + "\" + file2)
+                    My.Computer.FileSystem.DeleteFile(datafilepath + "\" + file2, _
+                       FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin, FileIO.UICancelOption.ThrowException)
+                    ' Dir would find the same file again on the next pass.
+                    If Err.Number <> 0 Then failed = file2 : Exit For
                 End If
             Next
             My.Computer.FileSystem.DeleteFile(datafilepath + "\dmapperNGTOPO.txt", _
@@ -78,7 +82,7 @@ Partial Public Class Dmapper3Form1
                 FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin, FileIO.UICancelOption.ThrowException)
             My.Computer.FileSystem.DeleteFile(datafilepath + "\garminbcWaypoints.txt", _
               FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin, FileIO.UICancelOption.ThrowException)
-            MsgBox("All Map Data Files Deleted", MsgBoxStyle.Information)
+            MsgBox(If(failed = "", "All Map Data Files Deleted", "Could not delete " & failed), MsgBoxStyle.Information)
         End If
     End Sub
 

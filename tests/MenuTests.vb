@@ -20,6 +20,19 @@ Public Class MenuTests
     End Sub
 
     <Fact>
+    Public Sub FreshStartNamesAFileItCannotDelete()
+        AppHost.FreshStart(Function(c) c.RadioButtonTurnOffAllMapPosting)
+        Dim locked = Path.Combine(AppHost.DataFolder, "dmapper.txf")
+        File.WriteAllText(locked, "data")
+        Process.Start("chattr", "+i " & locked).WaitForExit()
+        Try
+            Assert.EndsWith("Could not delete dmapper.txf", AppHost.MessagesDuring(Sub() AppHost.MainForm.FreshStartDeleteAllTheDataFilesAboveToolStripMenuItem.PerformClick()))
+        Finally
+            Process.Start("chattr", "-i " & locked).WaitForExit()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ViewItemsGiveTheirLayouts()
         Dim main = AppHost.MainForm
         Dim before = AppHost.Ui(Function() New Object() {main.Text, main.Bounds, main.DataGridView1.Bounds})
