@@ -67,9 +67,9 @@ Module ModuleStringProcessing
 
     Function parsestringtypeMICE(ByRef dataLine, ByRef stringtype, decodedstring, ByRef rawgpsdata) 'MIC-E 
 
-        ' Every failing step is skipped, e.g. Asc on an empty slice, so fields it did not reach
-        ' keep values from earlier packets.
-        On Error Resume Next
+        ' A failing step, e.g. Asc on an empty slice, ends the decode with "", so no position is
+        ' made from values of earlier packets.
+        On Error GoTo hoser
 
         Dim MyInt0, MyInt1, MyInt2, MyInt3, MyInt4, MyInt5 As Integer
         Dim MyStr0, MyStr1, MyStr2, MyStr3, MyStr4, MyStr5 As String
@@ -171,8 +171,8 @@ Module ModuleStringProcessing
             eastwest = "E"
         End If
 
-        ' "hh" is the 12-hour clock, so 14:05 gives "0205".
-        tracktime = Format(Now(), "hhmm")
+        ' "HH" is the 24-hour clock, as in the NMEA times, so 14:05 gives "1405".
+        tracktime = Format(Now(), "HHmm")
 
         If micestring <> "" Then Debug.Print("MicEencodedString$:" & micestring)
 
@@ -185,9 +185,13 @@ Module ModuleStringProcessing
         CheckForValidEastWest(eastwest, northsouth)
         CheckForValidLatLong(latitude, longitude)
 
-        ' Example result: "-33.2057,-117.7413,0205" for a south-west fix; N and E add no sign.
+        ' Example result: "-33.2057,-117.7413,1405" for a south-west fix; N and E add no sign.
         decodedstring = northsouth & latitude & "," & eastwest & longitude & "," & tracktime
 
+        Return decodedstring
+
+hoser:
+        decodedstring = ""
         Return decodedstring
 
     End Function
@@ -262,7 +266,7 @@ hoser:
             northsouth = (Mid(rawgpsdata, 9, 1))
             longitude = CDbl(Mid(rawgpsdata, 11, 3)) + (CDbl(Mid(rawgpsdata, 14, 5)) / 60)
             eastwest = (Mid(rawgpsdata, 19, 1))
-            tracktime = Format(Now, "hhmm")
+            tracktime = Format(Now, "HHmm")
 
             'dash standardizer:
 
@@ -415,12 +419,13 @@ hoser:
 
         Dim msgto, msgtext As String
 
-        ' The info field starts after "::" with the addressee, a colon, then the text.
-        Dim msginfofield = Mid(dataLine, InStr(dataLine, "::") + 2, InStr(dataLine, "{"))
+        ' The info field starts after "::" with the addressee, a colon, then the text and an
+        ' optional "{" message number.
+        Dim msginfofield = Mid(dataLine, InStr(dataLine, "::") + 2)
 
         ' Without a colon the length is -1, Mid raises and the handler returns "".
         msgto = Mid(msginfofield, 1, InStr(msginfofield, ":") - 1)
-        msgtext = Mid(msginfofield, InStr(msginfofield, ":") + 1, InStr(msginfofield, "{") - 1)
+        msgtext = Split(Mid(msginfofield, InStr(msginfofield, ":") + 1), "{")(0)
 
         Dim teststrX = Left(Right(msgtext, 3), 1)
 
@@ -428,7 +433,7 @@ hoser:
         Debug.Print(Val(teststrX))
 
         ' tracktime is whatever the last position decode stored.
-        decodedstring = msgto & "," & msginfofield & "," & tracktime
+        decodedstring = msgto & "," & msgtext & "," & tracktime
 
         Return decodedstring
 
@@ -473,7 +478,7 @@ hoser:
         End If
 
         If Val(longitude >= 180) Then
-            latitude = ""
+            longitude = ""
         End If
 
         Return latitude

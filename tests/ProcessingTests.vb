@@ -65,9 +65,10 @@ Public Class ProcessingTests
         AppHost.Receive(message)
         Assert.Equal(before, count())
         AppHost.Configure(Sub(c) c.CheckBoxAllowMessages.Checked = True)
-        AppHost.Receive(message)
-        Assert.Equal(before + 1, count())
-        Assert.StartsWith("K7TO     ,K7TO     :hello there{001", AppHost.Ui(Function() CStr(AppHost.MainForm.ListBox_decoded_strings.Items(before))))
+        AppHost.Receive(message, "K7MSG>APRS::K7TO     :no number")
+        Assert.Equal(before + 2, count())
+        Assert.StartsWith("K7TO     ,hello there,", AppHost.Ui(Function() CStr(AppHost.MainForm.ListBox_decoded_strings.Items(before))))
+        Assert.StartsWith("K7TO     ,no number,", AppHost.Ui(Function() CStr(AppHost.MainForm.ListBox_decoded_strings.Items(before + 1))))
         Assert.Null(AppHost.Row("K7MSG"))
         AppHost.Configure(Sub(c) c.CheckBoxAllowMessages.Checked = False)
     End Sub
