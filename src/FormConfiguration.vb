@@ -114,9 +114,8 @@ Public Class FormConfiguration
 
         Dim ColorTheBackground As DialogResult = ColorDialog1.ShowDialog()
 
-        ' The dialog result is not tested; ColorDialog1.Color is applied either way. It is not
-        ' saved to settings.
-        My.Forms.Dmapper3Form1.BackColor = ColorDialog1.Color
+        ' Applied only when the dialog is closed with OK. It is not saved to settings.
+        If ColorTheBackground = DialogResult.OK Then My.Forms.Dmapper3Form1.BackColor = ColorDialog1.Color
 
     End Sub
 
