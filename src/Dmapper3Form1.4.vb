@@ -67,7 +67,7 @@ Partial Public Class Dmapper3Form1
                     My.Computer.FileSystem.DeleteFile(datafilepath + "\" + file2, _
                        FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin, FileIO.UICancelOption.ThrowException)
                     ' Dir would find the same file again on the next pass.
-                    If Err.Number <> 0 Then failed = file2 : Exit For
+                    If Err.Number <> 0 Then failed = " " & file2 : Exit For
                 End If
             Next
             My.Computer.FileSystem.DeleteFile(datafilepath + "\dmapperNGTOPO.txt", _
@@ -82,7 +82,11 @@ Partial Public Class Dmapper3Form1
                 FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin, FileIO.UICancelOption.ThrowException)
             My.Computer.FileSystem.DeleteFile(datafilepath + "\garminbcWaypoints.txt", _
               FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin, FileIO.UICancelOption.ThrowException)
-            MsgBox(If(failed = "", "All Map Data Files Deleted", "Could not delete " & failed), MsgBoxStyle.Information)
+            ' A named file that is still there could not be deleted either.
+            For Each file2 In {"dmapperNGTOPO.txt", "dmapperNGTOPOnowCall.txt", "dmapperNGTOPOnowCall.tmp", "dmapperOziBackup.wpt", "garminbc.gpx", "garminbcWaypoints.txt"}
+                If My.Computer.FileSystem.FileExists(datafilepath + "\" + file2) Then failed &= " " & file2
+            Next
+            MsgBox(If(failed = "", "All Map Data Files Deleted", "Could not delete:" & failed), MsgBoxStyle.Information)
         End If
     End Sub
 

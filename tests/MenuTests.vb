@@ -22,13 +22,15 @@ Public Class MenuTests
     <Fact>
     Public Sub FreshStartNamesAFileItCannotDelete()
         AppHost.FreshStart(Function(c) c.RadioButtonTurnOffAllMapPosting)
-        Dim locked = Path.Combine(AppHost.DataFolder, "dmapper.txf")
-        File.WriteAllText(locked, "data")
-        Process.Start("chattr", "+i " & locked).WaitForExit()
+        Dim locked = {"dmapper.txf", "garminbc.gpx"}.Select(Function(name) Path.Combine(AppHost.DataFolder, name)).ToArray()
+        For Each file In locked
+            IO.File.WriteAllText(file, "data")
+            Process.Start("chattr", "+i " & file).WaitForExit()
+        Next
         Try
-            Assert.EndsWith("Could not delete dmapper.txf", AppHost.MessagesDuring(Sub() AppHost.MainForm.FreshStartDeleteAllTheDataFilesAboveToolStripMenuItem.PerformClick()))
+            Assert.EndsWith("Could not delete: dmapper.txf garminbc.gpx", AppHost.MessagesDuring(Sub() AppHost.MainForm.FreshStartDeleteAllTheDataFilesAboveToolStripMenuItem.PerformClick()))
         Finally
-            Process.Start("chattr", "-i " & locked).WaitForExit()
+            Process.Start("chattr", "-i " & String.Join(" ", locked)).WaitForExit()
         End Try
     End Sub
 
