@@ -63,11 +63,11 @@ Public Class GridTests
 
         Dim grid = AppHost.MainForm.DataGridView1
         Dim sortDescending = Sub() AppHost.Ui(Sub() grid.Sort(grid.Columns("Letter"), System.ComponentModel.ListSortDirection.Descending))
+        Dim letters = Function() AppHost.Ui(Function() grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("Letter").Value)).ToArray())
         ' Turned on while the rows are sorted H..A, Capture All labels the last row, A.
         sortDescending()
         AppHost.Configure(Sub(c) c.CheckBoxCaptureAll.Checked = True)
         Try
-            Dim letters = Function() AppHost.Ui(Function() grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("Letter").Value)).ToArray())
             Assert.Equal("ALL", letters()(7))
             AppHost.Receive("K7LATE>APRS:!4903.50N/07201.75W-")
             Assert.Equal("ALL", AppHost.Row("K7LATE").Cells("Letter").Value)
@@ -91,7 +91,7 @@ Public Class GridTests
         Finally
             AppHost.Configure(Sub(c) c.CheckBoxCaptureAll.Checked = False)
         End Try
-        Assert.Equal({"A", "B", "C", "D", "E", "F", "G", "H"}, AppHost.Ui(Function() grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("Letter").Value)).ToArray()))
+        Assert.Equal({"A", "B", "C", "D", "E", "F", "G", "H"}, letters())
     End Sub
 
     <Fact>

@@ -23,9 +23,9 @@ Public Class MenuTests
     Public Sub FreshStartNamesAFileItCannotDelete()
         AppHost.FreshStart(Function(c) c.RadioButtonTurnOffAllMapPosting)
         Dim locked = {"dmapper.txf", "garminbc.gpx"}.Select(Function(name) Path.Combine(AppHost.DataFolder, name)).ToArray()
-        For Each file In locked
-            IO.File.WriteAllText(file, "data")
-            Process.Start("chattr", "+i " & file).WaitForExit()
+        For Each lockedfile In locked
+            File.WriteAllText(lockedfile, "data")
+            Process.Start("chattr", "+i " & lockedfile).WaitForExit()
         Next
         Try
             Assert.EndsWith("Could not delete: dmapper.txf garminbc.gpx", AppHost.MessagesDuring(Sub() AppHost.MainForm.FreshStartDeleteAllTheDataFilesAboveToolStripMenuItem.PerformClick()))
