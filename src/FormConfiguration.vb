@@ -93,7 +93,7 @@ Public Class FormConfiguration
         PopulateComboBoxServerCmds()
     End Sub
 
-    Private Sub LinkLabelLinkLabelAPRSisFILTERS_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelAPRSisFILTERS.LinkClicked
+    Private Sub LinkLabelAPRSisFILTERS_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelAPRSisFILTERS.LinkClicked
         Try
             ' Opens the address with the default handler; any failure is ignored.
             System.Diagnostics.Process.Start("http://aprs2.net/wiki/pmwiki.php/Main/FilterGuide")
@@ -284,7 +284,7 @@ Public Class FormConfiguration
 
     End Sub
 
-    Private Sub BtnDeleteComboItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDeleteComboItem.Click
+    Private Sub BtnDeleteComboItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDeleteComboItem.Click
         Dim DeleteHistoryResult As MsgBoxResult = MsgBox("Are you sure you want to delete the item " & ComboBoxTelnetURL.Text & "?", MsgBoxStyle.YesNo)
         If DeleteHistoryResult = MsgBoxResult.Yes Then
             ComboBoxTelnetURL.Items.Remove(ComboBoxTelnetURL.SelectedItem)
@@ -390,7 +390,7 @@ Public Class FormConfiguration
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonUseDefaultDataPath.Click
+    Private Sub ButtonUseDefaultDataPath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonUseDefaultDataPath.Click
         ' This writes the setting right away, not only on Save. The label is updated too, so a
         ' later Save stores the same path.
         My.Settings.datafilefolder = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\Dmapper3Datafiles"
@@ -400,7 +400,7 @@ Public Class FormConfiguration
     ''' <summary>
     ''' Handles Click, not CheckedChanged, so the note appears only for a user click.
     ''' </summary>
-    Private Sub CheckBoxCaptureAll_CLick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxCaptureAll.Click
+    Private Sub CheckBoxCaptureAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxCaptureAll.Click
         If CheckBoxCaptureAll.Checked = True Then MsgBox("NOTE:Selecting this option will overwrite any data in the highest lettered row and replace it with any new position strings that aren't already designated in callsign boxes.", MsgBoxStyle.Information)
     End Sub
 End Class
