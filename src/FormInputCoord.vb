@@ -46,27 +46,26 @@ Public Class FormInputCoord
             End If
         End If
 
-        ' Keys.Delete has code 46, the same as ".", so typing a decimal point in a degrees box
-        ' switches the form to decimal-degrees entry.
-        If sender.Equals(TxtLatDegrees) And e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Delete) Then
+        ' Typing a decimal point in a degrees box switches the form to decimal-degrees entry.
+        If sender.Equals(TxtLatDegrees) And e.KeyChar = "."c Then
             Call formatToDecDeg()
         End If
 
-        If sender.Equals(txtLongDegrees) And e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Delete) Then
+        If sender.Equals(txtLongDegrees) And e.KeyChar = "."c Then
             Call formatToDecDeg()
         End If
 
         ' A "." in a minutes box switches the form to decimal-minutes entry.
-        If sender.Equals(txtLatMinutes) And e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Delete) Then
+        If sender.Equals(txtLatMinutes) And e.KeyChar = "."c Then
             Call formatToDecMin()
         End If
 
-        If sender.Equals(txtLongMinutes) And e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Delete) Then
+        If sender.Equals(txtLongMinutes) And e.KeyChar = "."c Then
             Call formatToDecMin()
         End If
 
         If sender.Equals(txtLatitudeNS) Then
-            If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Back) Then
+            If e.KeyChar = ControlChars.Back Then
                 txtLatitudeNS.Text = Nothing
             End If
 
@@ -92,7 +91,7 @@ Public Class FormInputCoord
 
         If sender.Equals(txtLongEW) Then
 
-            If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Back) Then
+            If e.KeyChar = ControlChars.Back Then
                 txtLongEW.Text = Nothing
 
             End If
@@ -114,9 +113,8 @@ Public Class FormInputCoord
             End Select
 
         End If
-        ' Keys.Return equals ControlChars.Cr, which the digit filter lets through, so Enter in any
-        ' box saves.
-        If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Return) Then
+        ' The digit filter lets Enter through, so Enter in any box saves.
+        If e.KeyChar = ControlChars.Cr Then
             Call Me.CoordSave()
         End If
 
