@@ -71,12 +71,12 @@ Module ModuleStringProcessing
         ' made from values of earlier packets.
         On Error GoTo hoser
 
-        Dim MyInt0, MyInt1, MyInt2, MyInt3, MyInt4, MyInt5 As Integer
-        Dim MyStr0, MyStr1, MyStr2, MyStr3, MyStr4, MyStr5 As String
-        Dim MyInt, MyInt7 As Integer
+        Dim destchar0, destchar1, destchar2, destchar3, destchar4, destchar5 As Integer
+        Dim latdigit0, latdigit1, latdigit2, latdigit3, latdigit4, latdigit5 As String
+        Dim londegrees, lonwholeminutes As Integer
         Dim lonbytedeg, lonbytemin, lonbytehmin As Integer
         Dim destination, infofield, oddbits, quotebits As String
-        Dim calc, lonminutes As Double
+        Dim lonhundredths, lonminutes As Double
         Dim micestring As String = dataLine
         rawgpsdata = dataLine
 
@@ -85,34 +85,34 @@ Module ModuleStringProcessing
         '1 Decode latitude digits  
         'decode latitude : takes the values of the ascii characters 0-9,A-J,K and L
 
-        MyInt0 = Asc(Left(destination, 1))
-        MyInt1 = Asc(Mid(destination, 2, 1))
+        destchar0 = Asc(Left(destination, 1))
+        destchar1 = Asc(Mid(destination, 2, 1))
 
-        If MyInt1 < 58 And MyInt1 > 47 Then
-            MyInt1 = MyInt1 + 32
+        If destchar1 < 58 And destchar1 > 47 Then
+            destchar1 = destchar1 + 32
         End If
 
-        MyInt2 = Asc(Mid(destination, 3, 1))
-        MyInt3 = Asc(Mid(destination, 4, 1))
-        MyInt4 = Asc(Mid(destination, 5, 1))
-        MyInt5 = Asc(Mid(destination, 6, 1))
+        destchar2 = Asc(Mid(destination, 3, 1))
+        destchar3 = Asc(Mid(destination, 4, 1))
+        destchar4 = Asc(Mid(destination, 5, 1))
+        destchar5 = Asc(Mid(destination, 6, 1))
 
-        MyStr0 = Right(Hex(MyInt0), 1)
-        MyStr1 = Right(Hex(MyInt1), 1)
-        MyStr2 = Right(Hex(MyInt2), 1)
-        MyStr3 = Right(Hex(MyInt3), 1)
-        MyStr4 = Right(Hex(MyInt4), 1)
-        MyStr5 = Right(Hex(MyInt5), 1)
+        latdigit0 = Right(Hex(destchar0), 1)
+        latdigit1 = Right(Hex(destchar1), 1)
+        latdigit2 = Right(Hex(destchar2), 1)
+        latdigit3 = Right(Hex(destchar3), 1)
+        latdigit4 = Right(Hex(destchar4), 1)
+        latdigit5 = Right(Hex(destchar5), 1)
 
         ' The low hex digit of each character gives one digit: the first two are degrees, the last
         ' four are minutes mm.hh. Digits 3,3,1,2,3,4 give 33 + 12.34/60 = 33.2057; the string plus
         ' number adds numerically.
-        latitude = (CStr(MyStr0) & CStr(MyStr1)) + Val("." & CStr(MyStr2) & CStr(MyStr3) & CStr(MyStr4) & CStr(MyStr5)) / 60 * 100
+        latitude = (latdigit0 & latdigit1) + Val("." & latdigit2 & latdigit3 & latdigit4 & latdigit5) / 60 * 100
 
         '2 Decode the N/S flag from the 4th destination character
-        If MyInt3 >= 80 And MyInt3 <= 90 Then
+        If destchar3 >= 80 And destchar3 <= 90 Then
             northsouth = "N"
-        ElseIf (MyInt3 >= 48 And MyInt3 <= 57) Or MyInt3 = 76 Then
+        ElseIf (destchar3 >= 48 And destchar3 <= 57) Or destchar3 = 76 Then
             northsouth = "S"
         End If
 
@@ -133,39 +133,39 @@ Module ModuleStringProcessing
         lonbytehmin = Asc(Mid(infofield, 4, 1))
 
         '4.1 get the degrees
-        MyInt = lonbytedeg - 28
+        londegrees = lonbytedeg - 28
 
-        If MyInt4 >= 80 Then
-            MyInt = MyInt + 100
+        If destchar4 >= 80 Then
+            londegrees = londegrees + 100
         End If
 
         ' The degree byte minus 28, plus 100 when the fifth destination character is code 80 or
         ' above; 180-189 folds to 100-109 and 190-199 to 0-9. Byte 118 gives 90, plus 100 is 190,
         ' folded to 0.
-        If MyInt >= 180 And MyInt <= 189 Then
-            MyInt = MyInt - 80
+        If londegrees >= 180 And londegrees <= 189 Then
+            londegrees = londegrees - 80
         End If
 
-        If MyInt >= 190 And MyInt <= 199 Then
-            MyInt = MyInt - 190
+        If londegrees >= 190 And londegrees <= 199 Then
+            londegrees = londegrees - 190
         End If
 
         ' Minutes byte minus 28, wrapped below 60, plus hundredths byte minus 28 over 100. Bytes
         ' 72 and 76 give 44.48 minutes, and 44.48/60 = 0.7413 degrees.
-        MyInt7 = lonbytemin - 28
+        lonwholeminutes = lonbytemin - 28
 
-        If MyInt7 >= 60 Then
-            MyInt7 = MyInt7 - 60
+        If lonwholeminutes >= 60 Then
+            lonwholeminutes = lonwholeminutes - 60
         End If
 
-        calc = (lonbytehmin - 28) / 100
+        lonhundredths = (lonbytehmin - 28) / 100
 
-        lonminutes = (MyInt7 + calc) / 60
-        longitude = MyInt + lonminutes
+        lonminutes = (lonwholeminutes + lonhundredths) / 60
+        longitude = londegrees + lonminutes
 
         '5 Decode longitude 
 
-        If MyInt5 >= 80 Then
+        If destchar5 >= 80 Then
             eastwest = "W"
         Else
             eastwest = "E"
@@ -296,16 +296,16 @@ hoser:
 
         ' Columns for "@092345z4903.50N/07201.75W": timestamp 2-7, latitude 9-15, N/S 16,
         ' longitude 18-25, E/W 26.
-        Dim CString1 = Mid(rawgpsdata, 2, 2)
-        Dim CString2 = Mid(rawgpsdata, 4, 2)
-        Dim CString3 = Mid(rawgpsdata, 6, 2)
+        Dim stampday = Mid(rawgpsdata, 2, 2)
+        Dim stamphour = Mid(rawgpsdata, 4, 2)
+        Dim stampminute = Mid(rawgpsdata, 6, 2)
         latitude = CDbl(Mid(rawgpsdata, 9, 2)) + (CDbl(Mid(rawgpsdata, 11, 5)) / 60)
         northsouth = (Mid(rawgpsdata, 16, 1))
         longitude = CDbl(Mid(rawgpsdata, 18, 3)) + (CDbl(Mid(rawgpsdata, 21, 5)) / 60)
         eastwest = (Mid(rawgpsdata, 26, 1))
         ' Characters 4-7 of the ddhhmm stamp, i.e. hhmm. This local hides the module-level
         ' tracktime, which stays unchanged.
-        Dim tracktime = CString2 & CString3
+        Dim tracktime = stamphour & stampminute
 
         'dash standardizer:
 
