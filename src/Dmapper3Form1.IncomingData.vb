@@ -255,7 +255,7 @@ Partial Public Class Dmapper3Form1
         End If
         LabelTelnetON.Visible = False
         ' Drops any partial line so the next session starts with an empty buffer.
-        telnetline2 = ""
+        telnetline = ""
     End Sub
 
     ''' <summary>
@@ -299,25 +299,22 @@ Partial Public Class Dmapper3Form1
                         If My.Settings.MapPostingNow = True Or My.Settings.ProcessingString = True Then
                         Else
                             ne_data = Chr(networkstream.ReadByte())
-                            telnetline = ne_data
                             ' In KISS mode each byte also goes to the KISS queue, and the line
                             ' assembly below still runs for it.
                             If My.Settings.TelnetKissMode = True Then ' Handle KISS data
-                                Dim chacode As Integer
-                                chacode = Asc(ne_data)
-                                TelnetKISSstring(chacode)
+                                TelnetKISSstring(Asc(ne_data))
                                 currenttime = time
                             End If
                             ' Only LF ends a line, so a CR before it stays in the queued text.
                             If Asc(ne_data) = 10 Then
                                 On Error Resume Next
-                                telnetfifo.Enqueue(telnetline2)
-                                Debug.Print("telnetThread post string to FIFO:" & telnetline2)
+                                telnetfifo.Enqueue(telnetline)
+                                Debug.Print("telnetThread post string to FIFO:" & telnetline)
                                 currenttime = time
-                                telnetline2 = ""
+                                telnetline = ""
                                 Application.DoEvents()
                             Else
-                                telnetline2 = telnetline2 & ne_data
+                                telnetline = telnetline & ne_data
                                 Application.DoEvents()
                             End If
                         End If 'Mappostingnow and processingstring
@@ -354,8 +351,8 @@ Partial Public Class Dmapper3Form1
                     comstringbyte = TelnetKissChar
                     kissnumbers.Enqueue(comstringbyte)
                 End If
-                Debug.Print("...COMSTRINGBYTE :" & CStr(comstringbyte) & " The byte upon Enqueue loop end")
-                Debug.Print("...    KISSNUMBERScnt:" & CStr(kissnumbers.Count) & " The number of bytes in FIFO upon loop end")
+                Debug.Print("...COMSTRINGBYTE :" & comstringbyte & " The byte upon Enqueue loop end")
+                Debug.Print("...    KISSNUMBERScnt:" & kissnumbers.Count & " The number of bytes in FIFO upon loop end")
             End If
         Catch ex As Exception
             Debug.Print("ERROR in TelnetKISSstring: " & ex.Message)
@@ -407,8 +404,8 @@ Partial Public Class Dmapper3Form1
                         End If
                     Loop
 
-                    Debug.Print("...COMSTRINGBYTE :" & CStr(comstringbyte) & " The byte upon Enqueue loop end")
-                    Debug.Print("...    KISSNUMBERScnt:" & CStr(kissnumbers.Count) & " The number of bytes in FIFO upon loop end")
+                    Debug.Print("...COMSTRINGBYTE :" & comstringbyte & " The byte upon Enqueue loop end")
+                    Debug.Print("...    KISSNUMBERScnt:" & kissnumbers.Count & " The number of bytes in FIFO upon loop end")
 
                     Exit Sub
                 End If
@@ -657,15 +654,15 @@ startagain:
         If TimerWatchKissTelnet.Enabled = True Then
             System.Diagnostics.Debugger.Break()
         End If
-        Dim filename As Integer
-        filename = FreeFile()
+        Dim filenumber As Integer
+        filenumber = FreeFile()
         Try
             If datafilepath = "" Then
                 Exit Sub
             End If
 
             If savelogfileconfig = True Then
-                FileOpen(filename, datafilepath + "\dmapperkiss.txt", OpenMode.Append, OpenAccess.Write)
+                FileOpen(filenumber, datafilepath + "\dmapperkiss.txt", OpenMode.Append, OpenAccess.Write)
             End If
 
             Do While kissnumbers.Count > 0
@@ -681,14 +678,14 @@ startagain:
                     ' The closing 192 goes in the next slot, after the frame's last byte.
                     If kissnumbers.Peek = 192 And j > 0 Then j = j + 1 : kissarrayd(j) = kissnumbers.Dequeue
                 End If
-                If savelogfileconfig = True Then Print(filename, CStr(kissarrayd(j)) & ",")
+                If savelogfileconfig = True Then Print(filenumber, kissarrayd(j) & ",")
 
                 ' A 192 after index 0 closes the frame and jumps to decoding.
                 If j > 0 And kissarrayd(j) = 192 Then GoTo kissframecomplete
                 j = j + 1
             Loop
 
-            If savelogfileconfig = True Then FileClose(filename)
+            If savelogfileconfig = True Then FileClose(filenumber)
             Exit Sub
 
 kissframecomplete:
@@ -739,14 +736,14 @@ kissframecomplete:
             Debug.Print(".....COMSTRING Kiss Converted:" & comstring & vbCrLf)
             Debug.Print(vbCrLf & "----------------------------------------------------------------")
 
-            If savelogfileconfig = True Then PrintLine(filename, "") 'send carriage return line feed to file
-            If savelogfileconfig = True Then PrintLine(filename, comstring)
+            If savelogfileconfig = True Then PrintLine(filenumber, "") 'send carriage return line feed to file
+            If savelogfileconfig = True Then PrintLine(filenumber, comstring)
             ' Resetting j makes the next call begin a new frame.
             j = 0 'reset array
         Catch ex As Exception
         End Try
 
-        FileClose(filename)
+        FileClose(filenumber)
 
         If comstring = "" Then
         Else

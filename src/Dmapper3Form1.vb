@@ -95,8 +95,7 @@ Partial Public Class Dmapper3Form1
     ''' </summary>
     Dim bytes(session.ReceiveBufferSize) As Byte
     Dim ne_data As String = ""
-    Dim telnetline As String = ""
-    Public telnetline2 As String = ""
+    Public telnetline As String = ""
 
     Dim trd As System.Threading.Thread
     Dim spktrd As System.Threading.Thread
