@@ -162,9 +162,7 @@ Module CallsignDisplayRows
 
             Dim LastHeardTime As Date = CDate(.Cells("Last Heard").Value.ToString)
 
-            Dim tTimeNow As Date = Now
-            Dim dtDifference As TimeSpan
-            dtDifference = tTimeNow - LastHeardTime
+            Dim dtDifference As TimeSpan = Now - LastHeardTime
 
             ' Reports under 10 seconds after the last one leave the colour as it was, so two feeds
             ' giving slightly different fixes do not flip it between red and green.

@@ -53,10 +53,7 @@ Partial Public Class Dmapper3Form1
            MsgBoxStyle.OkCancel)
         If response = MsgBoxResult.Ok Then
             Dim file2 As String
-            Dim filenumber As String
             For fcount = 1 To 99999
-                filenumber = Str(fcount)
-                If filenumber < 10 Then filenumber = "0" + LTrim(Str(fcount))
                 ' Dir returns the first match each pass; since that file is then deleted, the next
                 ' pass finds another, until none remain.
                 file2 = Dir(datafilepath + "\dmapper*.*xf")
@@ -211,12 +208,11 @@ Partial Public Class Dmapper3Form1
             If My.Settings.CaptureAll Then
                 ' Put back the real letter (kept in Tag) before sorting, so the "ALL" text does
                 ' not decide where its row lands.
-                For row As Object = 0 To rowlicense - 1
+                For row As Integer = 0 To rowlicense - 1
                     Dim cell As DataGridViewCell = DataGridView1.Rows(row).Cells("Letter")
                     If cell.Value = "ALL" Then
                         cell.Value = cell.Tag
                     End If
-                    cell = Nothing
                 Next
                 DataGridView1.Sort(DataGridView1.Columns("Letter"), System.ComponentModel.ListSortDirection.Ascending)
                 ' After the ascending sort, whichever row ends up last is labelled "ALL", its own

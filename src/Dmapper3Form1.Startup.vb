@@ -97,7 +97,6 @@ Partial Public Class Dmapper3Form1
     End Sub
 
     Sub LoadConfiguration()
-        Dim booleanMapProgramSelectArray As Boolean
         Me.Text = "DMAPPER gps conversion program   Version " & Application.ProductVersion & "  Copyrights Quillfern Software (2002)"
         ' Begin re-writing these with mysettings
         FormConfiguration.NumericUpDown_ComPortNumber.Value = My.Settings.comportconfig    ' load in the current COM port setting on start up *** this auto uses it for port selection like: dim string As string = comportconfig  so no more need for the comportconfig. 
@@ -157,11 +156,10 @@ Partial Public Class Dmapper3Form1
         ' CInt rounds the stored value to the nearest whole number.
         SendkeySleepValue = CInt(My.Settings.SendkeySleepValue)
         SendToOzi = My.Settings.SendToOzi ' removed from conflict with readconfig
-        booleanMapProgramSelectArray = True
-        ' Select Case True: the first checked radio button wins. If none of these five is checked
+        ' The first checked radio button wins. If none of these five is checked
         ' (for example when map posting is turned off), SendToMap keeps whatever value it already
         ' had.
-        Select Case booleanMapProgramSelectArray
+        Select Case True
             Case FormConfiguration.RadioButtonSendToOziMap.Checked = True : SendToMap = "SendToOzi"
             Case FormConfiguration.RadioButtonSendToNGTopoMap.Checked = True : SendToMap = "SendToNGTopo"
             Case FormConfiguration.RadioButtonSendToTNstdMap.Checked = True : SendToMap = "SendToTNstd"

@@ -36,7 +36,6 @@ Module ModuleMakeMapFiles
         rotateangle = "-200"
         Dim tacticalname As String = "Team1name"
 
-        Dim garmintrackname As String = CStr(trackname)
         Dim garminicon As String = "Flag, Red"
 
         ' Color equality also compares the known-colour identity, so a colour built from the same
@@ -135,11 +134,10 @@ Module ModuleMakeMapFiles
                         ChrW(34) + datelinetxf + ChrW(34) + ", " + ChrW(34) + "RT:" + tacticalname + ChrW(34) + ", " + linecolorhex + ", " + linecolordec
         End If
 
-        Dim basecamptrackname = trackname
-        GarminBaseCampstring = "-1, " + timecaption + ", " + latitude + ", " + longitude + ", " + " " + ", " + My.Settings.OziOptions + ", " + "1" + ", " + "0" + ", " + "0" + ", " + pinnumberhex + ", " + basecamptrackname + " @ " + datelinetxf
+        GarminBaseCampstring = "-1, " + timecaption + ", " + latitude + ", " + longitude + ", " + " " + ", " + My.Settings.OziOptions + ", " + "1" + ", " + "0" + ", " + "0" + ", " + pinnumberhex + ", " + trackname + " @ " + datelinetxf
         NGTOPOstring = latitude + ", " + longitude + ",0,   -777," + ", ," + timecaption
 
-        Dim NGTOPOname As String = garmintrackname
+        Dim NGTOPOname As String = CStr(trackname)
         If My.Settings.UseTactical Then NGTOPOname = CStr(FormConfiguration.CheckboxMapTacticalNames.Tag)
         NGTOPOstringText = latitude + ", " + longitude + ", " + rowname + "-" + timecaptionrxf + ", " + datelinerxf + ", " + NGTOPOname
         ' Same fields as the line above with the name and the row-time swapped, so the name is the
