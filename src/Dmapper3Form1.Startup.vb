@@ -156,9 +156,8 @@ Partial Public Class Dmapper3Form1
         ' CInt rounds the stored value to the nearest whole number.
         SendkeySleepValue = CInt(My.Settings.SendkeySleepValue)
         SendToOzi = My.Settings.SendToOzi ' removed from conflict with readconfig
-        ' The first checked radio button wins. If none of these five is checked
-        ' (for example when map posting is turned off), SendToMap keeps whatever value it already
-        ' had.
+        ' The first checked radio button wins. If none of these five is checked (for example when
+        ' map posting is turned off), SendToMap keeps whatever value it already had.
         Select Case True
             Case FormConfiguration.RadioButtonSendToOziMap.Checked = True : SendToMap = "SendToOzi"
             Case FormConfiguration.RadioButtonSendToNGTopoMap.Checked = True : SendToMap = "SendToNGTopo"
