@@ -227,6 +227,9 @@ Partial Public Class Dmapper3Form1
 
         ' start Thread to read from server
         Try
+            ' Drops any partial line so the new session starts with an empty buffer. Done here, not at
+            ' Disconnect, where the last session's thread could still add the byte it had just read.
+            telnetline = ""
             ' Reading runs on a background thread so it does not block the UI and does not keep
             ' the process alive on exit.
             trd = New Threading.Thread(AddressOf telnetThread)
@@ -254,8 +257,6 @@ Partial Public Class Dmapper3Form1
             session.Close()
         End If
         LabelTelnetON.Visible = False
-        ' Drops any partial line so the next session starts with an empty buffer.
-        telnetline = ""
     End Sub
 
     ''' <summary>

@@ -67,6 +67,8 @@ Public Class InputTests
 
     <Fact>
     Public Sub TelnetLogsInAndItsLinesReachTheGrid()
+        ' A byte that the last session's reading thread added after its Disconnect.
+        AppHost.Ui(Sub() AppHost.MainForm.telnetline = ChrW(192))
         TelnetSession(False, Sub(stream)
                                  Dim login = New StreamReader(stream).ReadLine()
                                  Assert.StartsWith("user None pass -1 vers Dmapper3 Ver3.0.0.0 filter a/50/-130/40/-115", login)
